@@ -1,0 +1,55 @@
+Partial Class frmGraph
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chtBoth As Global.System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents grpThrScale As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoThrAutoScale As System.Windows.Forms.RadioButton
+    Friend WithEvents lblThrMinScale As System.Windows.Forms.Label
+    Friend WithEvents lblThrMaxScale As System.Windows.Forms.Label
+    Friend WithEvents rdoThrManuScale As System.Windows.Forms.RadioButton
+    Friend WithEvents grpDenScale As System.Windows.Forms.GroupBox
+    Friend WithEvents lblDenMinScale As System.Windows.Forms.Label
+    Friend WithEvents rdoDenAutoScale As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoDenManuScale As System.Windows.Forms.RadioButton
+    Friend WithEvents lblDenMaxScale As System.Windows.Forms.Label
+    Friend WithEvents rdoThrOn1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOff1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOff3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOn3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOff2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOn2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOff4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOn4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOff5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOn5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOff6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoThrOn6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoDenOff1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoDenOn1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoDenOff2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoDenOn2 As System.Windows.Forms.RadioButton
+    Friend WithEvents lblSv As System.Windows.Forms.Label
+    Friend WithEvents lblPv As System.Windows.Forms.Label
+    Friend WithEvents lblBlue As System.Windows.Forms.Label
+    Friend WithEvents lblRed As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents TimNow As System.Windows.Forms.Timer
+    Friend WithEvents lblFrom As System.Windows.Forms.Label
+    Friend WithEvents lblTo As System.Windows.Forms.Label
+    Friend WithEvents lblFromTo As System.Windows.Forms.Label
+    Friend WithEvents btnSetIni As System.Windows.Forms.Button
+    Friend WithEvents btnThrScale As System.Windows.Forms.Button
+    Friend WithEvents btnDenScale As System.Windows.Forms.Button
+    Friend WithEvents txtThrMinScale As MyTextBox
+    Friend WithEvents txtThrMaxScale As MyTextBox
+    Friend WithEvents txtDenMinScale As MyTextBox
+    Friend WithEvents txtDenMaxScale As MyTextBox
+    Friend WithEvents bgWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents chkThr1Visible As System.Windows.Forms.CheckBox
+    Friend WithEvents chkThr2Visible As System.Windows.Forms.CheckBox
+    Friend WithEvents chkThr3Visible As System.Windows.Forms.CheckBox
+    Friend WithEvents chkThr4Visible As System.Windows.Forms.CheckBox
+    Friend WithEvents chkThr5Visible As System.Windows.Forms.CheckBox
+    Friend WithEvents chkThr6Visible As System.Windows.Forms.CheckBox
+End Class

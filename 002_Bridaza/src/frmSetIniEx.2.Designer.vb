@@ -1,0 +1,70 @@
+Partial Class frmSetIniEx
+    Inherits System.Windows.Forms.Form
+
+#Region "変数"
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents picLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents btnHelp As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents tabCtrl As System.Windows.Forms.TabControl
+    Friend WithEvents tabCommon As System.Windows.Forms.TabPage
+    Friend WithEvents tabGraph As System.Windows.Forms.TabPage
+    Friend WithEvents grpUnitNo As System.Windows.Forms.GroupBox
+    Friend WithEvents grpUnitNoDen As System.Windows.Forms.GroupBox
+    Friend WithEvents txtUnit8 As Bridaza.MyTextBox
+    Friend WithEvents txtUnit7 As Bridaza.MyTextBox
+    Friend WithEvents lblUnit8 As System.Windows.Forms.Label
+    Friend WithEvents lblUnit7 As System.Windows.Forms.Label
+    Friend WithEvents grpUnitNoThr As System.Windows.Forms.GroupBox
+    Friend WithEvents txtUnit6 As Bridaza.MyTextBox
+    Friend WithEvents txtUnit5 As Bridaza.MyTextBox
+    Friend WithEvents txtUnit4 As Bridaza.MyTextBox
+    Friend WithEvents txtUnit3 As Bridaza.MyTextBox
+    Friend WithEvents txtUnit2 As Bridaza.MyTextBox
+    Friend WithEvents txtUnit1 As Bridaza.MyTextBox
+    Friend WithEvents lblUnit6 As System.Windows.Forms.Label
+    Friend WithEvents lblUnit5 As System.Windows.Forms.Label
+    Friend WithEvents lblUnit4 As System.Windows.Forms.Label
+    Friend WithEvents lblUnit3 As System.Windows.Forms.Label
+    Friend WithEvents lblUnit2 As System.Windows.Forms.Label
+    Friend WithEvents lblUnit1 As System.Windows.Forms.Label
+    Friend WithEvents cboPortName As System.Windows.Forms.ComboBox
+    Friend WithEvents lblPortName As System.Windows.Forms.Label
+    Friend WithEvents grpColor As System.Windows.Forms.GroupBox
+    Friend WithEvents grpThrDen As System.Windows.Forms.GroupBox
+    Friend WithEvents lblAnnounce3 As System.Windows.Forms.Label
+    Friend WithEvents btnSeriesPvLineColor As System.Windows.Forms.Button
+    Friend WithEvents lblSeriesPvLineColor As System.Windows.Forms.Label
+    Friend WithEvents btnSeriesSvLineColor As System.Windows.Forms.Button
+    Friend WithEvents lblSeriesSvLineColor As System.Windows.Forms.Label
+    Friend WithEvents grpComm As System.Windows.Forms.GroupBox
+    Friend WithEvents btnChartAreaY2LineColor As System.Windows.Forms.Button
+    Friend WithEvents lblChartAreaY2LineColor As System.Windows.Forms.Label
+    Friend WithEvents btnChartAreaYLineColor As System.Windows.Forms.Button
+    Friend WithEvents lblChartAreaYLineColor As System.Windows.Forms.Label
+    Friend WithEvents btnChartAreaXLineColor As System.Windows.Forms.Button
+    Friend WithEvents lblChartAreaXLineColor As System.Windows.Forms.Label
+    Friend WithEvents btnChartAreaBackUnderColor As System.Windows.Forms.Button
+    Friend WithEvents lblChartAreaBackUnderColor As System.Windows.Forms.Label
+    Friend WithEvents btnChartAreaBackTopColor As System.Windows.Forms.Button
+    Friend WithEvents lblChartAreaBackTopColor As System.Windows.Forms.Label
+    Friend WithEvents btnChartBackColor As System.Windows.Forms.Button
+    Friend WithEvents lblChartBackColor As System.Windows.Forms.Label
+    Friend WithEvents grpBothHistory As System.Windows.Forms.GroupBox
+    Friend WithEvents grpDen2 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnDenPv2 As System.Windows.Forms.Button
+    Friend WithEvents lblDenPv2 As System.Windows.Forms.Label
+    Friend WithEvents btnDenSv2 As System.Windows.Forms.Button
+    Friend WithEvents lblDenSv2 As System.Windows.Forms.Label
+    Friend WithEvents grpThr4 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnThrPv4 As System.Windows.Forms.Button
+    Friend WithEvents lblThrPv4 As System.Windows.Forms.Label
+    Friend WithEvents btnThrSv4 As System.Windows.Forms.Button
+    Friend WithEvents lblThrSv4 As System.Windows.Forms.Label
+    Friend WithEvents grpDen1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnDenPv1 As System.Windows.Forms.Button
+    Friend WithEvents lblDenPv1 As System.Windows.Forms.Label
+    Friend WithEvents btnDenSv1 As System.Windows.Forms.Button
+    Friend WithEvents lblDenSv1 As System.Windows.Forms.Label
+#End Region
+End Class
