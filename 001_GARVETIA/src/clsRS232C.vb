@@ -37,9 +37,8 @@ Public MustInherit Class clsRS232C
             Return pPortName
         End Get
         Set(ByVal value As String)
-            ' The name is stored upper-cased, and a Nothing value throws NullReferenceException
-            ' here.
-            pPortName = value.ToUpper
+            ' The name is stored as given: a device path such as /dev/ttyUSB0 is case-sensitive.
+            pPortName = value
         End Set
     End Property
 

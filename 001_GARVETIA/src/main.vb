@@ -32,9 +32,8 @@ Public Class Main
             Return MyBase.PortName
         End Get
         Set(ByVal Value As String)
-            ' Port names are stored in upper case, so "com3" and "COM3" select the same port. A
-            ' Nothing value throws here.
-            MyBase.PortName = Value.ToUpper
+            ' The name is stored as given: a device path such as /dev/ttyUSB0 is case-sensitive.
+            MyBase.PortName = Value
         End Set
     End Property
     Public Shadows Property BaudRate() As Integer
@@ -1170,7 +1169,7 @@ Public Class Main
             '送信・受信
             ExecCommand(CmdType.SetCoolingFactor, Command, Rcvdata)
 
-            ProcResult(UnitType.THERMOSTAT, CmdType.SetData, Rcvdata, dummy)
+            ProcResult(UnitType.THERMOSTAT, CmdType.SetCoolingFactor, Rcvdata, dummy)
 
             ' An accepted write means E5CC. Exception code 03 means E5CN, and the error is cleared
             ' so the call reports success. Any other outcome sets Model to -1 and keeps the error.

@@ -1181,12 +1181,12 @@ Module comModule
         Try
             ret = TkhMain.Open()
 
-            ' Zero means success. An InvalidParameterError uses the library's own description.
+            ' Zero means success. A SYSTEM error uses the library's own description.
             ' Every other failure is translated by GetCommErrMessage from TkhMain.ErrType and
             ' ErrCode, not from ret.
             If ret <> 0 Then
                 Select Case ret
-                    Case GARVETIA.clsCom.ErrorType.InvalidParameterError
+                    Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
                     Case Else
                         Throw New Exception(GetCommErrMessage(TkhMain.ErrType, TkhMain.ErrCode))
@@ -1212,7 +1212,7 @@ Module comModule
 
             If ret <> 0 Then
                 Select Case ret
-                    Case GARVETIA.clsCom.ErrorType.InvalidParameterError
+                    Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
                     Case Else
                         Throw New Exception(GetCommErrMessage(TkhMain.ErrType, TkhMain.ErrCode))
@@ -1257,7 +1257,7 @@ Module comModule
 
             If ret <> 0 Then
                 Select Case ret
-                    Case GARVETIA.clsCom.ErrorType.InvalidParameterError
+                    Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
                     Case Else
                         Throw New Exception(GetCommErrMessage(TkhMain.ErrType, TkhMain.ErrCode))
@@ -1294,7 +1294,7 @@ Module comModule
             ret = TkhMain.GetSv(tmpUnitType, UnitNo, Value)
             If ret <> 0 Then
                 Select Case ret
-                    Case GARVETIA.clsCom.ErrorType.InvalidParameterError
+                    Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
                     Case Else
                         Throw New Exception(GetCommErrMessage(TkhMain.ErrType, TkhMain.ErrCode))
@@ -1332,7 +1332,7 @@ Module comModule
 
             If ret <> 0 Then
                 Select Case ret
-                    Case GARVETIA.clsCom.ErrorType.InvalidParameterError
+                    Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
                     Case Else
                         Throw New Exception(GetCommErrMessage(TkhMain.ErrType, TkhMain.ErrCode))
@@ -1369,7 +1369,7 @@ Module comModule
 
             If ret <> 0 Then
                 Select Case ret
-                    Case GARVETIA.clsCom.ErrorType.InvalidParameterError
+                    Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
                     Case Else
                         Throw New Exception(GetCommErrMessage(TkhMain.ErrType, TkhMain.ErrCode))
@@ -1404,7 +1404,7 @@ Module comModule
 
             If ret <> 0 Then
                 Select Case ret
-                    Case GARVETIA.clsCom.ErrorType.InvalidParameterError
+                    Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
                     Case Else
                         Throw New Exception(GetCommErrMessage(TkhMain.ErrType, TkhMain.ErrCode))
@@ -1423,12 +1423,12 @@ Module comModule
     Public Function GetCommErrMessage(ByVal ErrType As GARVETIA.clsCom.ErrorType, ByVal ErrCode As Integer) As String
         Dim strMessage As String = ""
 
-        ' Only CommError and UnitError have specific messages. Every other type gives
+        ' Only PROTOCOL and APPLICATION errors have specific messages. Every other type gives
         ' gErrMesC99.
         Select Case ErrType
-            Case GARVETIA.clsCom.ErrorType.CommError
+            Case GARVETIA.clsCom.ErrorType.PROTOCOL
                 Select Case ErrCode
-                    ' CommError codes 1 to 4 map to gErrMesC01 to gErrMesC04.
+                    ' PROTOCOL codes 1 to 4 map to gErrMesC01 to gErrMesC04.
                     Case 1
                         strMessage = gErrMesC01
                     Case 2
@@ -1437,13 +1437,13 @@ Module comModule
                         strMessage = gErrMesC03
                     Case 4
                         strMessage = gErrMesC04
-                    ' Any other CommError code falls back to gErrMesC99.
+                    ' Any other PROTOCOL code falls back to gErrMesC99.
                     Case Else
                         strMessage = gErrMesC99
                 End Select
-            Case GARVETIA.clsCom.ErrorType.UnitError
+            Case GARVETIA.clsCom.ErrorType.APPLICATION
                 Select Case ErrCode
-                    ' UnitError codes 9000 to 9007 map in order to gErrMesC05 to gErrMesC12;
+                    ' APPLICATION codes 9000 to 9007 map in order to gErrMesC05 to gErrMesC12;
                     ' for example, 9003 gives gErrMesC08.
                     Case 9000
                         strMessage = gErrMesC05
@@ -1461,7 +1461,7 @@ Module comModule
                         strMessage = gErrMesC11
                     Case 9007
                         strMessage = gErrMesC12
-                    ' Any other UnitError code falls back to gErrMesC99.
+                    ' Any other APPLICATION code falls back to gErrMesC99.
                     Case Else
                         strMessage = gErrMesC99
                 End Select

@@ -316,14 +316,14 @@ Partial Public Class frmGraph
 
                 ' PV 取得して Label に表示（一応値が取れている事を確認に）
                 Dim dbWk As Double = 0
-                Call GetPv(UnitType.eThermo, gUnitThrmoStat1, dbWk)
+                Call GetPv(UnitType.THERMOSTAT, gUnitThrmoStat1, dbWk)
                 ' Values are shown with one decimal, for example 25.04 becomes "25.0" and 99.96
                 ' becomes "100.0". The decimal separator follows the current culture.
                 lblValThrPv1.Text = dbWk.ToString("0.0")
 
                 ' SV 取得して Label に表示（一応値が取れている事を確認に）
                 dbWk = 0
-                Call GetSv(UnitType.eThermo, gUnitThrmoStat1, dbWk)
+                Call GetSv(UnitType.THERMOSTAT, gUnitThrmoStat1, dbWk)
                 lblValThrSv1.Text = dbWk.ToString("0.0")
 
                 ' The PV and SV labels are already filled, so ChangeSwitchInfo copies the fresh
@@ -356,12 +356,12 @@ Partial Public Class frmGraph
 
                 ' PV 取得して Label に表示（一応値が取れている事を確認に）
                 Dim dbWk As Double = 0
-                Call GetPv(UnitType.eThermo, gUnitThrmoStat2, dbWk)
+                Call GetPv(UnitType.THERMOSTAT, gUnitThrmoStat2, dbWk)
                 lblValThrPv2.Text = dbWk.ToString("0.0")
 
                 ' SV 取得して Label に表示（一応値が取れている事を確認に）
                 dbWk = 0
-                Call GetSv(UnitType.eThermo, gUnitThrmoStat2, dbWk)
+                Call GetSv(UnitType.THERMOSTAT, gUnitThrmoStat2, dbWk)
                 lblValThrSv2.Text = dbWk.ToString("0.0")
 
                 Call ChangeSwitchInfo(True, rdoThrOn2, rdoThrOff2, btnThrSv2, _
@@ -389,12 +389,12 @@ Partial Public Class frmGraph
 
                 ' PV 取得して Label に表示（一応値が取れている事を確認に）
                 Dim dbWk As Double = 0
-                Call GetPv(UnitType.eThermo, gUnitThrmoStat3, dbWk)
+                Call GetPv(UnitType.THERMOSTAT, gUnitThrmoStat3, dbWk)
                 lblValThrPv3.Text = dbWk.ToString("0.0")
 
                 ' SV 取得して Label に表示（一応値が取れている事を確認に）
                 dbWk = 0
-                Call GetSv(UnitType.eThermo, gUnitThrmoStat3, dbWk)
+                Call GetSv(UnitType.THERMOSTAT, gUnitThrmoStat3, dbWk)
                 lblValThrSv3.Text = dbWk.ToString("0.0")
 
                 Call ChangeSwitchInfo(True, rdoThrOn3, rdoThrOff3, btnThrSv3, _
@@ -422,12 +422,12 @@ Partial Public Class frmGraph
 
                 ' PV 取得して Label に表示（一応値が取れている事を確認に）
                 Dim dbWk As Double = 0
-                Call GetPv(UnitType.eThermo, gUnitThrmoStat4, dbWk)
+                Call GetPv(UnitType.THERMOSTAT, gUnitThrmoStat4, dbWk)
                 lblValThrPv4.Text = dbWk.ToString("0.0")
 
                 ' SV 取得して Label に表示（一応値が取れている事を確認に）
                 dbWk = 0
-                Call GetSv(UnitType.eThermo, gUnitThrmoStat4, dbWk)
+                Call GetSv(UnitType.THERMOSTAT, gUnitThrmoStat4, dbWk)
                 lblValThrSv4.Text = dbWk.ToString("0.0")
 
                 Call ChangeSwitchInfo(True, rdoThrOn4, rdoThrOff4, btnThrSv4, _
@@ -455,12 +455,12 @@ Partial Public Class frmGraph
 
                 ' PV 取得して Label に表示（一応値が取れている事を確認に）
                 Dim dbWk As Double = 0
-                Call GetPv(UnitType.eThermo, gUnitThrmoStat5, dbWk)
+                Call GetPv(UnitType.THERMOSTAT, gUnitThrmoStat5, dbWk)
                 lblValThrPv5.Text = dbWk.ToString("0.0")
 
                 ' SV 取得して Label に表示（一応値が取れている事を確認に）
                 dbWk = 0
-                Call GetSv(UnitType.eThermo, gUnitThrmoStat5, dbWk)
+                Call GetSv(UnitType.THERMOSTAT, gUnitThrmoStat5, dbWk)
                 lblValThrSv5.Text = dbWk.ToString("0.0")
 
                 Call ChangeSwitchInfo(True, rdoThrOn5, rdoThrOff5, btnThrSv5, _
@@ -488,12 +488,12 @@ Partial Public Class frmGraph
 
                 ' PV 取得して Label に表示（一応値が取れている事を確認に）
                 Dim dbWk As Double = 0
-                Call GetPv(UnitType.eThermo, gUnitThrmoStat6, dbWk)
+                Call GetPv(UnitType.THERMOSTAT, gUnitThrmoStat6, dbWk)
                 lblValThrPv6.Text = dbWk.ToString("0.0")
 
                 ' SV 取得して Label に表示（一応値が取れている事を確認に）
                 dbWk = 0
-                Call GetSv(UnitType.eThermo, gUnitThrmoStat6, dbWk)
+                Call GetSv(UnitType.THERMOSTAT, gUnitThrmoStat6, dbWk)
                 lblValThrSv6.Text = dbWk.ToString("0.0")
 
                 Call ChangeSwitchInfo(True, rdoThrOn6, rdoThrOff6, btnThrSv6, _
@@ -514,7 +514,7 @@ Partial Public Class frmGraph
 
     '　温調(1)の SV 設定
     Private Sub btnThrSv1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnThrSv1.Click
-        Using frmChSv As New frmSetSv(gUnitThrmoStat1, gThermoStat1, UnitType.eThermo, _
+        Using frmChSv As New frmSetSv(gUnitThrmoStat1, gThermoStat1, UnitType.THERMOSTAT, _
                                       lblValThrPv1.Text, lblValThrSv1.Text)
             ' The labels change only when the dialog returns OK and gblnCommOpen is False.
             ' Otherwise the displayed SV text is left as it is.
@@ -531,7 +531,7 @@ Partial Public Class frmGraph
 
     '　温調(2)の SV 設定
     Private Sub btnThrSv2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnThrSv2.Click
-        Using frmChSv As New frmSetSv(gUnitThrmoStat2, gThermoStat2, UnitType.eThermo, _
+        Using frmChSv As New frmSetSv(gUnitThrmoStat2, gThermoStat2, UnitType.THERMOSTAT, _
                                       lblValThrPv2.Text, lblValThrSv2.Text)
             If (frmChSv.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                 If (gblnCommOpen = False) Then
@@ -544,7 +544,7 @@ Partial Public Class frmGraph
 
     '　温調(3)の SV 設定
     Private Sub btnThrSv3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnThrSv3.Click
-        Using frmChSv As New frmSetSv(gUnitThrmoStat3, gThermoStat3, UnitType.eThermo, _
+        Using frmChSv As New frmSetSv(gUnitThrmoStat3, gThermoStat3, UnitType.THERMOSTAT, _
                                       lblValThrPv3.Text, lblValThrSv3.Text)
             If (frmChSv.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                 If (gblnCommOpen = False) Then
@@ -557,7 +557,7 @@ Partial Public Class frmGraph
 
     '　温調(4)の SV 設定
     Private Sub btnThrSv4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnThrSv4.Click
-        Using frmChSv As New frmSetSv(gUnitThrmoStat4, gThermoStat4, UnitType.eThermo, _
+        Using frmChSv As New frmSetSv(gUnitThrmoStat4, gThermoStat4, UnitType.THERMOSTAT, _
                                       lblValThrPv4.Text, lblValThrSv4.Text)
             If (frmChSv.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                 If (gblnCommOpen = False) Then
@@ -570,7 +570,7 @@ Partial Public Class frmGraph
 
     '　温調(5)の SV 設定
     Private Sub btnThrSv5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnThrSv5.Click
-        Using frmChSv As New frmSetSv(gUnitThrmoStat5, gThermoStat5, UnitType.eThermo, _
+        Using frmChSv As New frmSetSv(gUnitThrmoStat5, gThermoStat5, UnitType.THERMOSTAT, _
                                       lblValThrPv5.Text, lblValThrSv5.Text)
             If (frmChSv.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                 If (gblnCommOpen = False) Then
@@ -583,7 +583,7 @@ Partial Public Class frmGraph
 
     '　温調(6)の SV 設定
     Private Sub btnThrSv6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnThrSv6.Click
-        Using frmChSv As New frmSetSv(gUnitThrmoStat6, gThermoStat6, UnitType.eThermo, _
+        Using frmChSv As New frmSetSv(gUnitThrmoStat6, gThermoStat6, UnitType.THERMOSTAT, _
                                       lblValThrPv6.Text, lblValThrSv6.Text)
             If (frmChSv.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                 If (gblnCommOpen = False) Then
@@ -650,12 +650,12 @@ Partial Public Class frmGraph
 
                 ' PV 取得して Label に表示（一応値が取れている事を確認に）
                 Dim dbWk As Double = 0
-                Call GetPv(UnitType.eDensiMeter, gUnitDensiMeter1, dbWk)
+                Call GetPv(UnitType.DENSIMETER, gUnitDensiMeter1, dbWk)
                 lblValDenPv1.Text = dbWk.ToString("0.0")
 
                 ' SV 取得して Label に表示（一応値が取れている事を確認に）
                 dbWk = 0
-                Call GetSv(UnitType.eDensiMeter, gUnitDensiMeter1, dbWk)
+                Call GetSv(UnitType.DENSIMETER, gUnitDensiMeter1, dbWk)
                 lblValDenSv1.Text = dbWk.ToString("0.0")
 
                 Call ChangeSwitchInfo(True, rdoDenOn1, rdoDenOff1, btnDenSv1, _
@@ -683,12 +683,12 @@ Partial Public Class frmGraph
 
                 ' PV 取得して Label に表示（一応値が取れている事を確認に）
                 Dim dbWk As Double = 0
-                Call GetPv(UnitType.eDensiMeter, gUnitDensiMeter2, dbWk)
+                Call GetPv(UnitType.DENSIMETER, gUnitDensiMeter2, dbWk)
                 lblValDenPv2.Text = dbWk.ToString("0.0")
 
                 ' SV 取得して Label に表示（一応値が取れている事を確認に）
                 dbWk = 0
-                Call GetSv(UnitType.eDensiMeter, gUnitDensiMeter2, dbWk)
+                Call GetSv(UnitType.DENSIMETER, gUnitDensiMeter2, dbWk)
                 lblValDenSv2.Text = dbWk.ToString("0.0")
 
                 Call ChangeSwitchInfo(True, rdoDenOn2, rdoDenOff2, btnDenSv2, _
@@ -710,7 +710,7 @@ Partial Public Class frmGraph
     '　密度(1)の SV 設定
     Private Sub btnDenSv1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDenSv1.Click
         '　密度１
-        Using frmChSv As New frmSetSv(gUnitDensiMeter1, gDensiMeter1, UnitType.eDensiMeter, _
+        Using frmChSv As New frmSetSv(gUnitDensiMeter1, gDensiMeter1, UnitType.DENSIMETER, _
                                       lblValDenPv1.Text, lblValDenSv1.Text)
             ' Same rule as the temperature SV buttons. The combined label for density 1 is
             ' lblValSv7.
@@ -726,7 +726,7 @@ Partial Public Class frmGraph
     '　密度(2)の SV 設定
     Private Sub btnDenSv2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDenSv2.Click
         '　密度２
-        Using frmChSv As New frmSetSv(gUnitDensiMeter2, gDensiMeter2, UnitType.eDensiMeter, _
+        Using frmChSv As New frmSetSv(gUnitDensiMeter2, gDensiMeter2, UnitType.DENSIMETER, _
                                       lblValDenPv2.Text, lblValDenSv2.Text)
 
             If (frmChSv.ShowDialog() = Windows.Forms.DialogResult.OK) Then

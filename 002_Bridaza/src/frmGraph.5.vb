@@ -125,8 +125,8 @@ Partial Public Class frmGraph
 
 			' The unit type is passed to the constructor and also assigned to UnitType. SetCaption
 			' is called only after the name and data arrays are set.
-			mfrmLarge(0) = New frmLarge(clsCom.UnitType.thermo)
-			mfrmLarge(0).UnitType = clsCom.UnitType.thermo
+			mfrmLarge(0) = New frmLarge(clsCom.UnitType.THERMOSTAT)
+			mfrmLarge(0).UnitType = clsCom.UnitType.THERMOSTAT
 			mfrmLarge(0).UnitName = gThermoStat1
 			' Every enlarged window gets the same chtDatLargeX array, so a change to one X label
 			' is seen by all eight windows.
@@ -171,8 +171,8 @@ Partial Public Class frmGraph
 			chtThr2.Series("chtSerThrSv2").Points.DataBindXY(chtDatThrX, New IEnumerable() {chtDatThr2Sv})
 			chtBoth.Series(gThermoStat2).Points.DataBindXY(chtDatBothX, New IEnumerable() {chtDatBoth2Pv})
 
-			mfrmLarge(1) = New frmLarge(clsCom.UnitType.thermo)
-			mfrmLarge(1).UnitType = clsCom.UnitType.thermo
+			mfrmLarge(1) = New frmLarge(clsCom.UnitType.THERMOSTAT)
+			mfrmLarge(1).UnitType = clsCom.UnitType.THERMOSTAT
 			mfrmLarge(1).UnitName = gThermoStat2
 			mfrmLarge(1).DataX = chtDatLargeX
 			mfrmLarge(1).DataPv = chtDatLarge2Pv
@@ -215,8 +215,8 @@ Partial Public Class frmGraph
 			chtThr3.Series("chtSerThrSv3").Points.DataBindXY(chtDatThrX, New IEnumerable() {chtDatThr3Sv})
 			chtBoth.Series(gThermoStat3).Points.DataBindXY(chtDatBothX, New IEnumerable() {chtDatBoth3Pv})
 
-			mfrmLarge(2) = New frmLarge(clsCom.UnitType.thermo)
-			mfrmLarge(2).UnitType = clsCom.UnitType.thermo
+			mfrmLarge(2) = New frmLarge(clsCom.UnitType.THERMOSTAT)
+			mfrmLarge(2).UnitType = clsCom.UnitType.THERMOSTAT
 			mfrmLarge(2).UnitName = gThermoStat3
 			mfrmLarge(2).DataX = chtDatLargeX
 			mfrmLarge(2).DataPv = chtDatLarge3Pv
@@ -259,8 +259,8 @@ Partial Public Class frmGraph
 			chtThr4.Series("chtSerThrSv4").Points.DataBindXY(chtDatThrX, New IEnumerable() {chtDatThr4Sv})
 			chtBoth.Series(gThermoStat4).Points.DataBindXY(chtDatBothX, New IEnumerable() {chtDatBoth4Pv})
 
-			mfrmLarge(3) = New frmLarge(clsCom.UnitType.thermo)
-			mfrmLarge(3).UnitType = clsCom.UnitType.thermo
+			mfrmLarge(3) = New frmLarge(clsCom.UnitType.THERMOSTAT)
+			mfrmLarge(3).UnitType = clsCom.UnitType.THERMOSTAT
 			mfrmLarge(3).UnitName = gThermoStat4
 			mfrmLarge(3).DataX = chtDatLargeX
 			mfrmLarge(3).DataPv = chtDatLarge4Pv
@@ -303,8 +303,8 @@ Partial Public Class frmGraph
 			chtThr5.Series("chtSerThrSv5").Points.DataBindXY(chtDatThrX, New IEnumerable() {chtDatThr5Sv})
 			chtBoth.Series(gThermoStat5).Points.DataBindXY(chtDatBothX, New IEnumerable() {chtDatBoth5Pv})
 
-			mfrmLarge(4) = New frmLarge(clsCom.UnitType.thermo)
-			mfrmLarge(4).UnitType = clsCom.UnitType.thermo
+			mfrmLarge(4) = New frmLarge(clsCom.UnitType.THERMOSTAT)
+			mfrmLarge(4).UnitType = clsCom.UnitType.THERMOSTAT
 			mfrmLarge(4).UnitName = gThermoStat5
 			mfrmLarge(4).DataX = chtDatLargeX
 			mfrmLarge(4).DataPv = chtDatLarge5Pv
@@ -347,8 +347,8 @@ Partial Public Class frmGraph
 			chtThr6.Series("chtSerThrSv6").Points.DataBindXY(chtDatThrX, New IEnumerable() {chtDatThr6Sv})
 			chtBoth.Series(gThermoStat6).Points.DataBindXY(chtDatBothX, New IEnumerable() {chtDatBoth6Pv})
 
-			mfrmLarge(5) = New frmLarge(clsCom.UnitType.thermo)
-			mfrmLarge(5).UnitType = clsCom.UnitType.thermo
+			mfrmLarge(5) = New frmLarge(clsCom.UnitType.THERMOSTAT)
+			mfrmLarge(5).UnitType = clsCom.UnitType.THERMOSTAT
 			mfrmLarge(5).UnitName = gThermoStat6
 			mfrmLarge(5).DataX = chtDatLargeX
 			mfrmLarge(5).DataPv = chtDatLarge6Pv
@@ -398,8 +398,8 @@ Partial Public Class frmGraph
 
 			' Slots 6 and 7 of mfrmLarge hold the density meters, and slots 0 to 5 hold the
 			' thermostats.
-			mfrmLarge(6) = New frmLarge(clsCom.UnitType.density)
-			mfrmLarge(6).UnitType = clsCom.UnitType.density
+			mfrmLarge(6) = New frmLarge(clsCom.UnitType.DENSIMETER)
+			mfrmLarge(6).UnitType = clsCom.UnitType.DENSIMETER
 			mfrmLarge(6).UnitName = gDensiMeter1
 			mfrmLarge(6).DataX = chtDatLargeX
 			mfrmLarge(6).DataPv = chtDatLarge7Pv
@@ -443,8 +443,8 @@ Partial Public Class frmGraph
 			chtDen2.Series("chtSerDenSv2").Points.DataBindXY(chtDatDenX, New IEnumerable() {chtDatDen2Sv})
 			chtBoth.Series(gDensiMeter2).Points.DataBindXY(chtDatBothX, New IEnumerable() {chtDatBoth8Pv})
 
-			mfrmLarge(7) = New frmLarge(clsCom.UnitType.density)
-			mfrmLarge(7).UnitType = clsCom.UnitType.density
+			mfrmLarge(7) = New frmLarge(clsCom.UnitType.DENSIMETER)
+			mfrmLarge(7).UnitType = clsCom.UnitType.DENSIMETER
 			mfrmLarge(7).UnitName = gDensiMeter2
 			mfrmLarge(7).DataX = chtDatLargeX
 			mfrmLarge(7).DataPv = chtDatLarge8Pv

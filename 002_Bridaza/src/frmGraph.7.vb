@@ -118,7 +118,7 @@ Partial Public Class frmGraph
                             ' Type, X data and PV/SV arrays are all assigned before SetLargeValue
                             ' is called. Moving the call above these lines would draw with the
                             ' previous values.
-                            mfrmLarge(0).UnitType = UnitType.Thermo
+                            mfrmLarge(0).UnitType = UnitType.THERMOSTAT
                             mfrmLarge(0).DataX = chtDatLargeX
                             mfrmLarge(0).DataPv = chtDatLarge1Pv
                             mfrmLarge(0).DataSv = chtDatLarge1Sv
@@ -179,7 +179,7 @@ Partial Public Class frmGraph
                             Else
                                 mfrmLarge(1).Cnt = UBound(chtDatLargeX)
                             End If
-                            mfrmLarge(1).UnitType = UnitType.Thermo
+                            mfrmLarge(1).UnitType = UnitType.THERMOSTAT
                             mfrmLarge(1).DataX = chtDatLargeX
                             mfrmLarge(1).DataPv = chtDatLarge2Pv
                             mfrmLarge(1).DataSv = chtDatLarge2Sv
@@ -236,7 +236,7 @@ Partial Public Class frmGraph
                             Else
                                 mfrmLarge(2).Cnt = UBound(chtDatLargeX)
                             End If
-                            mfrmLarge(2).UnitType = UnitType.Thermo
+                            mfrmLarge(2).UnitType = UnitType.THERMOSTAT
                             mfrmLarge(2).DataX = chtDatLargeX
                             mfrmLarge(2).DataPv = chtDatLarge3Pv
                             mfrmLarge(2).DataSv = chtDatLarge3Sv
@@ -295,7 +295,7 @@ Partial Public Class frmGraph
                                 mfrmLarge(3).Cnt = UBound(chtDatLargeX)
                             End If
 
-                            mfrmLarge(3).UnitType = UnitType.Thermo
+                            mfrmLarge(3).UnitType = UnitType.THERMOSTAT
                             mfrmLarge(3).DataX = chtDatLargeX
                             mfrmLarge(3).DataPv = chtDatLarge4Pv
                             mfrmLarge(3).DataSv = chtDatLarge4Sv
@@ -355,7 +355,7 @@ Partial Public Class frmGraph
                                 mfrmLarge(4).Cnt = UBound(chtDatLargeX)
                             End If
 
-                            mfrmLarge(4).UnitType = UnitType.Thermo
+                            mfrmLarge(4).UnitType = UnitType.THERMOSTAT
                             mfrmLarge(4).DataX = chtDatLargeX
                             mfrmLarge(4).DataPv = chtDatLarge5Pv
                             mfrmLarge(4).DataSv = chtDatLarge5Sv
@@ -412,7 +412,7 @@ Partial Public Class frmGraph
                             Else
                                 mfrmLarge(5).Cnt = UBound(chtDatLargeX)
                             End If
-                            mfrmLarge(5).UnitType = UnitType.Thermo
+                            mfrmLarge(5).UnitType = UnitType.THERMOSTAT
                             mfrmLarge(5).DataX = chtDatLargeX
                             mfrmLarge(5).DataPv = chtDatLarge6Pv
                             mfrmLarge(5).DataSv = chtDatLarge6Sv
@@ -471,7 +471,7 @@ Partial Public Class frmGraph
                             Else
                                 mfrmLarge(6).Cnt = UBound(chtDatLargeX)
                             End If
-                            mfrmLarge(6).UnitType = UnitType.Density
+                            mfrmLarge(6).UnitType = UnitType.DENSIMETER
                             mfrmLarge(6).DataX = chtDatLargeX
                             mfrmLarge(6).DataPv = chtDatLarge7Pv
                             mfrmLarge(6).DataSv = chtDatLarge7Sv
@@ -523,7 +523,7 @@ Partial Public Class frmGraph
                             Else
                                 mfrmLarge(7).Cnt = UBound(chtDatLargeX)
                             End If
-                            mfrmLarge(7).UnitType = UnitType.Density
+                            mfrmLarge(7).UnitType = UnitType.DENSIMETER
                             mfrmLarge(7).DataX = chtDatLargeX
                             mfrmLarge(7).DataPv = chtDatLarge8Pv
                             mfrmLarge(7).DataSv = chtDatLarge8Sv

@@ -725,7 +725,7 @@ CheckDone:
 
         RtnEC = TkhMain.Run100AT(gFeedBackUnit)
 
-        If RtnEC = clsCom.ErrorType.Ok Then
+        If RtnEC = clsCom.ErrorType.NONE Then
             Call CabStatus(True)
 
             ' On success, the status timer starts polling every 3000 ms, which is 3 s.
@@ -754,7 +754,7 @@ CheckDone:
 
         RtnEC = TkhMain.GetRev(gFeedBackUnit, gFeedBackModel, dblRev)
 
-        If RtnEC = clsCom.ErrorType.Ok Then
+        If RtnEC = clsCom.ErrorType.NONE Then
             ' numRevision.Value is a Decimal. A revision outside the control's Minimum to Maximum
             ' range throws ArgumentOutOfRangeException here.
             numRevision.Value = dblRev

@@ -16,8 +16,8 @@ Partial Public Class frmGraph
         mRTN = TkhMain.SetRev(gFeedBackUnit, gFeedBackModel, intValue)
         ' Communication errors use the library's own description. Other errors are turned into
         ' text from the error code.
-        If mRTN <> GARVETIA.clsCom.ErrorType.Success Then
-            If mRTN = GARVETIA.clsCom.ErrorType.Com Then
+        If mRTN <> GARVETIA.clsCom.ErrorType.NONE Then
+            If mRTN = GARVETIA.clsCom.ErrorType.SYSTEM Then
                 strMessage = TkhMain.ErrDescription
             Else
                 strMessage = GetCommErrMessage(mRTN, TkhMain.ErrCode)
@@ -32,13 +32,13 @@ Partial Public Class frmGraph
         Dim dblResult(3) As Double
 
         mRTN = TkhMain.StopAT(gFeedBackUnit)
-        If mRTN = GARVETIA.clsCom.ErrorType.Success Then
+        If mRTN = GARVETIA.clsCom.ErrorType.NONE Then
             TimStatus.Enabled = False
             CabStatus(False)
             ' After a successful stop the values are reread so the grid shows the tuned result.
             btnResRead.PerformClick()
         Else
-            If mRTN = GARVETIA.clsCom.ErrorType.Com Then
+            If mRTN = GARVETIA.clsCom.ErrorType.SYSTEM Then
                 strMessage = TkhMain.ErrDescription
             Else
                 strMessage = GetCommErrMessage(mRTN, TkhMain.ErrCode)
@@ -54,12 +54,12 @@ Partial Public Class frmGraph
         Dim dblResult(3) As Double
 
         mRTN = TkhMain.GetPID(gFeedBackUnit, gFeedBackModel, dblResult, -1)
-        If mRTN = GARVETIA.clsCom.ErrorType.Success Then
+        If mRTN = GARVETIA.clsCom.ErrorType.NONE Then
             For iChannel = 0 To 2
                 grdResult(1, iChannel).Value = IIf(mbPoint(iChannel), dblResult(iChannel).ToString("0.0"), dblResult(iChannel).ToString("0"))
             Next
         Else
-            If mRTN = GARVETIA.clsCom.ErrorType.Com Then
+            If mRTN = GARVETIA.clsCom.ErrorType.SYSTEM Then
                 strMessage = TkhMain.ErrDescription
             Else
                 strMessage = GetCommErrMessage(mRTN, TkhMain.ErrCode)
@@ -172,8 +172,8 @@ Partial Public Class frmGraph
         Next
 
         mRTN = TkhMain.SetPID(gFeedBackUnit, gFeedBackModel, dblResult, -1)
-        If mRTN <> GARVETIA.clsCom.ErrorType.Success Then
-            If mRTN = GARVETIA.clsCom.ErrorType.Com Then
+        If mRTN <> GARVETIA.clsCom.ErrorType.NONE Then
+            If mRTN = GARVETIA.clsCom.ErrorType.SYSTEM Then
                 strMessage = TkhMain.ErrDescription
             Else
                 strMessage = GetCommErrMessage(mRTN, TkhMain.ErrCode)
@@ -246,7 +246,7 @@ Partial Public Class frmGraph
         Dim strMessage As String
 
         mRTN = TkhMain.GetStatus(gFeedBackUnit, dblValue)
-        If mRTN = GARVETIA.clsCom.ErrorType.Success Then
+        If mRTN = GARVETIA.clsCom.ErrorType.NONE Then
             ' A clear bit &H800000 in the status means tuning is no longer running. The cancel
             ' path then stops the timer and rereads the results. Exit Sub skips the re-enable
             ' below, so polling also stays off if StopAT fails there.
@@ -255,7 +255,7 @@ Partial Public Class frmGraph
                 Exit Sub
             End If
         Else
-            If mRTN = GARVETIA.clsCom.ErrorType.Com Then
+            If mRTN = GARVETIA.clsCom.ErrorType.SYSTEM Then
                 strMessage = TkhMain.ErrDescription
             Else
                 strMessage = GetCommErrMessage(mRTN, TkhMain.ErrCode)
@@ -273,19 +273,19 @@ Partial Public Class frmGraph
         Dim intRT As Integer
 
         mRTN = TkhMain.GetThermoModel(gFeedBackUnit, enumModel)
-        If mRTN = GARVETIA.clsCom.ErrorType.Success Then
+        If mRTN = GARVETIA.clsCom.ErrorType.NONE Then
             ' The model must be stored before GetRT, which takes it as an argument.
             gFeedBackModel = CInt(enumModel)
             mRTN = TkhMain.GetRT(gFeedBackUnit, gFeedBackModel, intRT)
-            If mRTN = GARVETIA.clsCom.ErrorType.Success Then
+            If mRTN = GARVETIA.clsCom.ErrorType.NONE Then
                 mRT = intRT
             End If
         End If
-        If mRTN <> GARVETIA.clsCom.ErrorType.Success Then
+        If mRTN <> GARVETIA.clsCom.ErrorType.NONE Then
             ' Only a Received error with code 9000 is silent. Every other failure is shown.
-            If (mRTN <> GARVETIA.clsCom.ErrorType.Received) OrElse (TkhMain.ErrCode <> 9000) Then
+            If (mRTN <> GARVETIA.clsCom.ErrorType.APPLICATION) OrElse (TkhMain.ErrCode <> 9000) Then
                 Dim strMessage As String
-                If mRTN = GARVETIA.clsCom.ErrorType.Com Then
+                If mRTN = GARVETIA.clsCom.ErrorType.SYSTEM Then
                     strMessage = TkhMain.ErrDescription
                 Else
                     strMessage = GetCommErrMessage(mRTN, TkhMain.ErrCode)

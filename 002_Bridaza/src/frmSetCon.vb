@@ -556,7 +556,7 @@ Public Class frmSetCon
 
             ' CheckUnit reports a failed probe by throwing, so a unit that does not answer lands
             ' in the catch below.
-            If CheckUnit(UnitType.TRO, gUnitThrmoStat1) = False Then
+            If CheckUnit(UnitType.THERMOSTAT, gUnitThrmoStat1) = False Then
                 Throw New Exception
             End If
 
@@ -587,7 +587,7 @@ Public Class frmSetCon
                 rdoThrOn2.Checked = True
             End If
 
-            If CheckUnit(UnitType.TRO, gUnitThrmoStat2) = False Then
+            If CheckUnit(UnitType.THERMOSTAT, gUnitThrmoStat2) = False Then
                 Throw New Exception
             End If
 
@@ -613,7 +613,7 @@ Public Class frmSetCon
                 rdoThrOn3.Checked = True
             End If
 
-            If CheckUnit(UnitType.TRO, gUnitThrmoStat3) = False Then
+            If CheckUnit(UnitType.THERMOSTAT, gUnitThrmoStat3) = False Then
                 Throw New Exception
             End If
 
@@ -639,7 +639,7 @@ Public Class frmSetCon
                 rdoThrOn4.Checked = True
             End If
 
-            If CheckUnit(UnitType.TRO, gUnitThrmoStat4) = False Then
+            If CheckUnit(UnitType.THERMOSTAT, gUnitThrmoStat4) = False Then
                 Throw New Exception
             End If
 
@@ -665,7 +665,7 @@ Public Class frmSetCon
                 rdoThrOn5.Checked = True
             End If
 
-            If CheckUnit(UnitType.TRO, gUnitThrmoStat5) = False Then
+            If CheckUnit(UnitType.THERMOSTAT, gUnitThrmoStat5) = False Then
                 Throw New Exception
             End If
 
@@ -691,7 +691,7 @@ Public Class frmSetCon
                 rdoThrOn6.Checked = True
             End If
 
-            If CheckUnit(UnitType.TRO, gUnitThrmoStat6) = False Then
+            If CheckUnit(UnitType.THERMOSTAT, gUnitThrmoStat6) = False Then
                 Throw New Exception
             End If
 
@@ -717,7 +717,7 @@ Public Class frmSetCon
                 rdoDenOn1.Checked = True
             End If
 
-            If CheckUnit(UnitType.DNS, gUnitDensiMeter1) = False Then
+            If CheckUnit(UnitType.DENSIMETER, gUnitDensiMeter1) = False Then
                 Throw New Exception
             End If
 
@@ -734,17 +734,17 @@ Public Class frmSetCon
             beforeMaker = CType(gMakerDensiMeter1, MAKER)
             Try
 
-                ' Unit 9 switches to 7 with SOKEN. Any other value, 7 included, is tried as 9 with
-                ' ROHRER. So a failed 7 retries as 9/ROHRER, and a failed 9 retries as 7/SOKEN.
+                ' Unit 9 switches to 7 with YAMATAKE. Any other value, 7 included, is tried as 9 with
+                ' OMRON. So a failed 7 retries as 9/OMRON, and a failed 9 retries as 7/YAMATAKE.
                 If gUnitDensiMeter1 = 9 Then
                     gUnitDensiMeter1 = 7
-                    gMakerDensiMeter1 = MAKER.SOKEN
+                    gMakerDensiMeter1 = MAKER.YAMATAKE
                 Else
                     gUnitDensiMeter1 = 9
-                    gMakerDensiMeter1 = MAKER.ROHRER
+                    gMakerDensiMeter1 = MAKER.OMRON
                 End If
 
-                If CheckUnit(UnitType.DNS, gUnitDensiMeter1) = False Then
+                If CheckUnit(UnitType.DENSIMETER, gUnitDensiMeter1) = False Then
                     Throw New Exception
                 End If
 
@@ -779,7 +779,7 @@ Public Class frmSetCon
                 rdoDenOn2.Checked = True
             End If
 
-            If CheckUnit(UnitType.DNS, gUnitDensiMeter2) = False Then
+            If CheckUnit(UnitType.DENSIMETER, gUnitDensiMeter2) = False Then
                 Throw New Exception
             End If
 
@@ -792,16 +792,16 @@ Public Class frmSetCon
             beforeValue = gUnitDensiMeter2
             beforeMaker = CType(gMakerDensiMeter2, MAKER)
             Try
-                ' This is the same fallback as the upper density meter, using the pair 10 (ROHRER)
-                ' and 8 (SOKEN).
+                ' This is the same fallback as the upper density meter, using the pair 10 (OMRON)
+                ' and 8 (YAMATAKE).
                 If gUnitDensiMeter2 = 10 Then
                     gUnitDensiMeter2 = 8
-                    gMakerDensiMeter2 = MAKER.SOKEN
+                    gMakerDensiMeter2 = MAKER.YAMATAKE
                 Else
                     gUnitDensiMeter2 = 10
-                    gMakerDensiMeter2 = MAKER.ROHRER
+                    gMakerDensiMeter2 = MAKER.OMRON
                 End If
-                If CheckUnit(UnitType.DNS, gUnitDensiMeter2) = False Then
+                If CheckUnit(UnitType.DENSIMETER, gUnitDensiMeter2) = False Then
                     Throw New Exception
                 End If
 

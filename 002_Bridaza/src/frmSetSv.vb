@@ -73,7 +73,7 @@ Public Class frmSetSv
                         Exit Sub
                     End If
                 ' 0 and 100 pass; a unit type other than these two skips the range check.
-                Case UnitType.DENSI_METER '*** 密度計 ***
+                Case UnitType.DENSIMETER '*** 密度計 ***
                     If Not (Double.Parse(txtValueSv.Text) >= minDensi And Double.Parse(txtValueSv.Text) <= maxDensi) Then
                         MessageBox.Show(gErrMesM04, gErrTtl01, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         txtValueSv.Focus()
