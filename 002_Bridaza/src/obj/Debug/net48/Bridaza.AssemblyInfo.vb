@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("Bridaza"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+a91767304b383faa9cba1dcce867074818f7a419"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+335e70bca69ece6e8b6613c1952b1ea0d96a71b2"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("Bridaza"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("Bridaza"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0")> 

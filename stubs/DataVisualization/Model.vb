@@ -1,0 +1,257 @@
+' Stand-in for the chart model of System.Windows.Forms.DataVisualization (areas, axes, series,
+' points, legends, annotations): only the members the program uses, kept for real.
+Imports System.Drawing
+
+Public Enum AxisEnabled
+    Auto
+    [True]
+    [False]
+End Enum
+
+Public Enum AxisType
+    Primary
+    Secondary
+End Enum
+
+Public Enum ChartDashStyle
+    NotSet
+    Dash
+    DashDot
+    DashDotDot
+    Dot
+    Solid
+End Enum
+
+Public Enum GradientStyle
+    None
+    LeftRight
+    TopBottom
+End Enum
+
+Public Enum LabelAutoFitStyles
+    None = 0
+    IncreaseFont = 1
+    DecreaseFont = 2
+End Enum
+
+Public Enum SeriesChartType
+    Line = 3
+    FastLine = 6
+End Enum
+
+Public Enum Docking
+    Top
+    Right
+    Bottom
+    Left
+End Enum
+
+Public Enum LegendStyle
+    Column
+    Row
+    Table
+End Enum
+
+Public Enum ScrollBarButtonStyles
+    None = 0
+    SmallScroll = 1
+End Enum
+
+Public Enum CalloutStyle
+    SimpleLine
+    Borderline
+End Enum
+
+Public Enum LineAnchorCapStyle
+    None
+    Arrow
+    Diamond
+End Enum
+
+Public Class ChartArea
+    Implements IDisposable
+
+    Public Property Name As String = ""
+    Public Property Visible As Boolean = True
+    Public Property BackColor As Color = Color.White
+    Public Property BackSecondaryColor As Color = Color.Empty
+    Public Property BackGradientStyle As GradientStyle
+    Public ReadOnly Property AxisX As New Axis
+    Public ReadOnly Property AxisY As New Axis
+    Public ReadOnly Property AxisY2 As New Axis
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
+End Class
+
+Public Class Axis
+    Private mMinimum As Double = Double.NaN
+    Private mMaximum As Double = Double.NaN
+    Private mSpanMin As Double = Double.NaN
+    Private mSpanMax As Double = Double.NaN
+
+    Public Property Enabled As AxisEnabled
+    Public Property Interval As Double
+    Public Property IsMarginVisible As Boolean = True
+    Public Property IsLabelAutoFit As Boolean = True
+    Public Property IsStartedFromZero As Boolean = True
+    Public Property LabelAutoFitStyle As LabelAutoFitStyles
+    Public ReadOnly Property MajorGrid As New Grid
+    Public ReadOnly Property LabelStyle As New LabelStyle
+    Public Property ScaleView As New AxisScaleView
+    Public Property ScrollBar As New AxisScrollBar
+
+    ''' <summary>
+    ''' NaN makes the bound automatic; an automatic bound reads as the data span last painted.
+    ''' </summary>
+    Public Property Minimum As Double
+        Get
+            Return If(Double.IsNaN(mMinimum), mSpanMin, mMinimum)
+        End Get
+        Set(ByVal value As Double)
+            mMinimum = value
+        End Set
+    End Property
+
+    Public Property Maximum As Double
+        Get
+            Return If(Double.IsNaN(mMaximum), mSpanMax, mMaximum)
+        End Get
+        Set(ByVal value As Double)
+            mMaximum = value
+        End Set
+    End Property
+
+    Friend Sub SetSpan(ByVal series As IEnumerable(Of Series), ByVal type As AxisType)
+        mSpanMin = Double.NaN
+        mSpanMax = Double.NaN
+        For Each s As Series In series
+            If Not s.Enabled OrElse s.YAxisType <> type Then Continue For
+            For Each p As DataPoint In s.Points
+                Dim y As Double = p.YValues(0)
+                If Double.IsNaN(y) OrElse Double.IsInfinity(y) Then Continue For
+                If Double.IsNaN(mSpanMin) OrElse y < mSpanMin Then mSpanMin = y
+                If Double.IsNaN(mSpanMax) OrElse y > mSpanMax Then mSpanMax = y
+            Next
+        Next
+        If mSpanMin = mSpanMax Then
+            mSpanMin -= 1
+            mSpanMax += 1
+        End If
+    End Sub
+End Class
+
+Public Class Grid
+    Public Property Interval As Double
+    Public Property LineColor As Color = Color.Black
+    Public Property LineDashStyle As ChartDashStyle = ChartDashStyle.Solid
+End Class
+
+Public Class LabelStyle
+    Public Property ForeColor As Color = Color.Black
+End Class
+
+Public Class AxisScaleView
+    Public Property Position As Double = Double.NaN
+    Public Property Size As Double = Double.NaN
+    Public Property SmallScrollSize As Double = Double.NaN
+    Public Property Zoomable As Boolean = True
+End Class
+
+Public Class AxisScrollBar
+    Public Property Size As Double = 14
+    Public Property ButtonStyle As ScrollBarButtonStyles
+    Public Property IsPositionedInside As Boolean = True
+    Public Property BackColor As Color = Color.Empty
+    Public Property ButtonColor As Color = Color.Empty
+    Public Property LineColor As Color = Color.Empty
+End Class
+
+Public Class Series
+    Implements IDisposable
+
+    Public Property Name As String = ""
+    Public Property Enabled As Boolean = True
+    Public Property ChartType As SeriesChartType = SeriesChartType.Line
+    Public Property Color As Color = Color.Empty
+    Public Property BorderWidth As Integer = 1
+    Public Property BorderDashStyle As ChartDashStyle = ChartDashStyle.Solid
+    Public Property YAxisType As AxisType = AxisType.Primary
+    Public ReadOnly Property Points As New DataPointCollection
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
+End Class
+
+Public Class DataPoint
+    Public Property AxisLabel As String = ""
+    Public Property YValues As Double()
+End Class
+
+Public Class DataPointCollection
+    Inherits Collections.ObjectModel.Collection(Of DataPoint)
+
+    ''' <summary>
+    ''' Replaces the points with copies of the given values: one point per X value, its Y taken at
+    ''' the same index of each Y array.
+    ''' </summary>
+    Public Sub DataBindXY(ByVal xValue As IEnumerable, ByVal ParamArray yValues As IEnumerable())
+        Clear()
+        Dim ys As New List(Of List(Of Object))
+        For Each y As IEnumerable In yValues
+            Dim values As New List(Of Object)
+            For Each v As Object In y
+                values.Add(v)
+            Next
+            ys.Add(values)
+        Next
+        Dim i As Integer = 0
+        For Each x As Object In xValue
+            Dim p As New DataPoint With {.AxisLabel = Convert.ToString(x), .YValues = New Double(ys.Count - 1) {}}
+            For j As Integer = 0 To ys.Count - 1
+                p.YValues(j) = Convert.ToDouble(ys(j)(i))
+            Next
+            Add(p)
+            i += 1
+        Next
+    End Sub
+
+    Public Function AddXY(ByVal xValue As Object, ByVal ParamArray yValue As Object()) As Integer
+        Dim p As New DataPoint With {.AxisLabel = Convert.ToString(xValue), .YValues = New Double(yValue.Length - 1) {}}
+        For j As Integer = 0 To yValue.Length - 1
+            p.YValues(j) = Convert.ToDouble(yValue(j))
+        Next
+        Add(p)
+        Return Count - 1
+    End Function
+End Class
+
+Public Class Legend
+    Implements IDisposable
+
+    Public Property Alignment As StringAlignment
+    Public Property Docking As Docking
+    Public Property LegendStyle As LegendStyle
+    Public Property ItemColumnSpacing As Integer
+    Public Property BackColor As Color = Color.Empty
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
+End Class
+
+Public Class CalloutAnnotation
+    Public Property Name As String = ""
+    Public Property Text As String = ""
+    Public Property AnchorX As Double = Double.NaN
+    Public Property AnchorY As Double = Double.NaN
+    Public Property AnchorOffsetX As Double
+    Public Property AnchorOffsetY As Double
+    Public Property AnchorDataPoint As DataPoint
+    Public Property CalloutStyle As CalloutStyle
+    Public Property CalloutAnchorCap As LineAnchorCapStyle
+    Public Property AllowAnchorMoving As Boolean
+    Public Property AllowMoving As Boolean
+    Public Property AllowSelecting As Boolean
+    Public Property ClipToChartArea As String = ""
+    Public Property BackColor As Color = Color.Empty
+End Class
