@@ -319,10 +319,13 @@ Public MustInherit Class clsRS232C
                 .Handshake = pHandShake
                 .DtrEnable = pDtrEnable
                 .RtsEnable = pRtsEnable
-                .DiscardNull = pDiscardNull
+                ' Mono's SerialPort implements neither DiscardNull nor ReceivedBytesThreshold and
+                ' throws even for their defaults (False and 1), so they are passed on only when set
+                ' to something else.
+                If pDiscardNull <> False Then .DiscardNull = pDiscardNull
                 .ReadBufferSize = pBufferSize
                 .WriteBufferSize = pBufferSize
-                .ReceivedBytesThreshold = pRecvThreshold
+                If pRecvThreshold <> 1 Then .ReceivedBytesThreshold = pRecvThreshold
                 .Encoding = pEncoding
                 .ReadTimeout = pTimeoutmsec
                 .WriteTimeout = pTimeoutmsec

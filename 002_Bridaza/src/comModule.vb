@@ -670,7 +670,7 @@ Module comModule
         ' For example, an executable at ...\Tool\app.exe gives ...\Tool\INI\BRIDAZA.ini. The
         ' result is stored in IniFilePath, which every Get/Put helper reads, so this must run
         ' before any of them.
-        IniFilePath = exefilepath.Substring(0, exefilepath.LastIndexOf("\")) & "\INI\BRIDAZA.ini"
+        IniFilePath = exefilepath.Substring(0, exefilepath.LastIndexOf(IO.Path.DirectorySeparatorChar)) & "\INI\BRIDAZA.ini"
 
         Return IniFilePath
 

@@ -29,7 +29,7 @@ Partial Public Class frmGraph
         ' The help file is looked for in a HELP folder next to the executable. For example,
         ' D:\Tool\app.exe gives D:\Tool\HELP\Bridaza.chm.
         Dim path As String = Application.ExecutablePath
-        Dim strHelpFilePath As String = path.Substring(0, path.LastIndexOf("\")) & "\HELP\Bridaza.chm"
+        Dim strHelpFilePath As String = path.Substring(0, path.LastIndexOf(IO.Path.DirectorySeparatorChar)) & "\HELP\Bridaza.chm"
 
         ' Tab index 0 to 3 selects help topic 01 to 04. Any other index opens no help.
         Select Case tabCtrl.SelectedIndex

@@ -115,8 +115,8 @@ Public Class frmSetCon
 
         ExecFullName = Application.ExecutablePath
         ' The help file is expected in a HELP folder next to the executable. The folder path is
-        ' cut at the last backslash of the executable path.
-        HelpFullName = ExecFullName.Substring(0, ExecFullName.LastIndexOf("\")) & "\HELP\Bridaza.chm"
+        ' cut at the last directory separator of the executable path.
+        HelpFullName = ExecFullName.Substring(0, ExecFullName.LastIndexOf(IO.Path.DirectorySeparatorChar)) & "\HELP\Bridaza.chm"
         Help.ShowHelp(Me, HelpFullName, HelpNavigator.Topic, "html\consettingform-01.html")
     End Sub
     ''' <summary>

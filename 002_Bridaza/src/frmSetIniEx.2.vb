@@ -461,7 +461,7 @@ Partial Public Class frmSetIniEx
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
         Dim strExePath As String = Application.ExecutablePath
         ' The help file is looked up in a HELP folder beside the executable.
-        Dim strHelpPath As String = strExePath.Substring(0, strExePath.LastIndexOf("\")) & "\HELP\Bridaza.chm"
+        Dim strHelpPath As String = strExePath.Substring(0, strExePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) & "\HELP\Bridaza.chm"
 
         'タブページ切替による表示変更
         Select Case tabCtrl.SelectedIndex
