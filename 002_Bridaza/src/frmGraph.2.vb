@@ -20,7 +20,13 @@ Partial Public Class frmGraph
     End Property
 
 
-    Private Sub frmGraph_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmGraph_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' The unit arrays are sized before anything below or the close handlers index them.
+        ReDim chtAreaThr(5), chtSerThrPv(5), chtSerThrSv(5)
+        ReDim chtAreaDen(1), chtSerDenPv(1), chtSerDenSv(1)
+        ReDim chtSerBothPv(7), mfrmLarge(7)
+        ReDim mResultMax(2), mResultMin(2), mbPoint(2)
 
         Try
             'フォームキャプション設定

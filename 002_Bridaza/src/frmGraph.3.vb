@@ -5,7 +5,7 @@ Partial Public Class frmGraph
     Inherits System.Windows.Forms.Form
 
     '　終了確認
-    Private Sub frmGraph_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmGraph_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Dim strFilePosi As String
 
@@ -89,7 +89,7 @@ Partial Public Class frmGraph
     End Sub
 
     '　終了時
-    Private Sub frmGraph_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmGraph_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim iCtr As Integer
 
         ' An exception in any of these three calls skips the rest of this block. The chart cleanup

@@ -352,7 +352,7 @@ Partial Public Class frmGraph
             txtThrMaxScale.Text = ""
             txtThrMinScale.Text = ""
             txtDenMaxScale.Text = ""
-            txtThrMinScale.Text = ""
+            txtDenMinScale.Text = ""
 
         Catch ex As Exception
             ' エラー発生

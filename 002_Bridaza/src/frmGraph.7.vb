@@ -593,7 +593,7 @@ Partial Public Class frmGraph
                     mstrKeepDnsMin = CStr(chtBoth.ChartAreas.Item("chtAreaBoth").AxisY2.Minimum)
 
                 End If
-                If rdoThrAutoScale.Checked Then
+                If rdoDenAutoScale.Checked Then
                     txtDenMaxScale.Text = mstrKeepDnsMax
                     txtDenMinScale.Text = mstrKeepDnsMin
                 End If

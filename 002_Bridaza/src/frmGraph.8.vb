@@ -717,6 +717,115 @@ CheckDone:
     End Sub
 
     ''' <summary>
+    ''' Normal polling: one sample of every unit that is On, shown through SetValue, until the
+    ''' worker is cancelled (recording starts) or the form closes.
+    ''' </summary>
+    Private Sub bgWorker_Normal_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgWorker_Normal.DoWork
+
+        Do Until bgWorker_Normal.CancellationPending OrElse mblnAppEndFlg
+            GetSample()
+            Me.Invoke(New SetValueDelegate(AddressOf SetValue))
+            mintCntX += 1
+            ' This mode has no interval of its own; a sample a second keeps the screen live.
+            WaitUntil(Now.AddSeconds(1), bgWorker_Normal)
+        Loop
+        ' FormClosing waits for this flag before the form goes.
+        If mblnAppEndFlg Then
+            mblnComNormalEndFlg = True
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Recording: writes the three header lines that ChkDriveEmpty sizes, then e.Argument samples,
+    ''' one every gintSelInt seconds, minutes or hours, each shown and appended by WriteCsv.
+    ''' </summary>
+    Private Sub bgWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgWorker.DoWork
+        Dim intRows As Integer = CInt(e.Argument)
+        Dim dteStart As DateTime = Now
+        Dim dblInterval As Double = gintSelInt * {1, 60, 3600}(gintSelIntUnit)
+
+        Me.Invoke(New SetStartEndDelegate(AddressOf SetStartEnd), dteStart)
+        Using sw As New System.IO.StreamWriter(My.Computer.FileSystem.CombinePath(gstrWriteFilePath, gstrWriteFileName + ".csv"), False, System.Text.Encoding.Default)
+            sw.WriteLine(gFileSamplingHeader)
+            sw.WriteLine(gintSelInt.ToString & gstrSelIntUnit & "," & mdteCommStart.ToString(gDateTimeFormat) & "," & mdteCommEnd.ToString(gDateTimeFormat))
+            sw.WriteLine(gFileDetailHeader)
+        End Using
+
+        For intRow As Integer = 1 To intRows
+            If bgWorker.CancellationPending Then
+                e.Cancel = True
+                Exit For
+            End If
+            Dim dteNow As DateTime = Now
+            GetSample()
+            Me.Invoke(New SetValueDelegate(AddressOf SetValue))
+            Me.Invoke(New SetStartEndDelegate(AddressOf WriteCsv), dteNow)
+            mintCntX += 1
+            bgWorker.ReportProgress(intRow * 100 \ intRows)
+            If intRow < intRows Then
+                WaitUntil(dteStart.AddSeconds(dblInterval * intRow), bgWorker)
+            End If
+        Next
+
+    End Sub
+
+    ''' <summary>
+    ''' Reads PV and SV of every unit that is On, on the form's thread, into its chart buffers: at
+    ''' index mintCntX while a buffer fills, else shifted one place left into the last slot. A
+    ''' failed read leaves NaN.
+    ''' </summary>
+    Private Sub GetSample()
+        Dim intUnitNo() As Integer = {gUnitThrmoStat1, gUnitThrmoStat2, gUnitThrmoStat3, gUnitThrmoStat4, gUnitThrmoStat5, gUnitThrmoStat6, gUnitDensiMeter1, gUnitDensiMeter2}
+        Dim dblPv()() As Double = {chtDatThr1Pv, chtDatThr2Pv, chtDatThr3Pv, chtDatThr4Pv, chtDatThr5Pv, chtDatThr6Pv, chtDatDen1Pv, chtDatDen2Pv}
+        Dim dblSv()() As Double = {chtDatThr1Sv, chtDatThr2Sv, chtDatThr3Sv, chtDatThr4Sv, chtDatThr5Sv, chtDatThr6Sv, chtDatDen1Sv, chtDatDen2Sv}
+        Dim dblBothPv()() As Double = {chtDatBoth1Pv, chtDatBoth2Pv, chtDatBoth3Pv, chtDatBoth4Pv, chtDatBoth5Pv, chtDatBoth6Pv, chtDatBoth7Pv, chtDatBoth8Pv}
+        Dim dblLargePv()() As Double = {chtDatLarge1Pv, chtDatLarge2Pv, chtDatLarge3Pv, chtDatLarge4Pv, chtDatLarge5Pv, chtDatLarge6Pv, chtDatLarge7Pv, chtDatLarge8Pv}
+        Dim dblLargeSv()() As Double = {chtDatLarge1Sv, chtDatLarge2Sv, chtDatLarge3Sv, chtDatLarge4Sv, chtDatLarge5Sv, chtDatLarge6Sv, chtDatLarge7Sv, chtDatLarge8Sv}
+
+        For i As Integer = 0 To 7
+            If gblnUnitStatus(i) Then
+                Dim unitType As clsCom.UnitType = If(i < 6, clsCom.UnitType.THERMOSTAT, clsCom.UnitType.DENSIMETER)
+                Dim dblValuePv As Double = ReadUnit(AddressOf GetPv, unitType, intUnitNo(i))
+                Dim dblValueSv As Double = ReadUnit(AddressOf GetSv, unitType, intUnitNo(i))
+                PutSample(dblPv(i), dblValuePv)
+                PutSample(dblSv(i), dblValueSv)
+                PutSample(dblBothPv(i), dblValuePv)
+                PutSample(dblLargePv(i), dblValuePv)
+                PutSample(dblLargeSv(i), dblValueSv)
+            End If
+        Next
+    End Sub
+
+    Private Function ReadUnit(ByVal comm As GetCommDelegate, ByVal unitType As clsCom.UnitType, ByVal unitNo As Integer) As Double
+        Dim args() As Object = {unitType, unitNo, Double.NaN}
+        Try
+            Me.Invoke(comm, args)
+            Return CDbl(args(2))
+        Catch ex As Exception
+            Return Double.NaN
+        End Try
+    End Function
+
+    Private Sub PutSample(ByVal buffer() As Double, ByVal value As Double)
+        If mintCntX < buffer.Length Then
+            buffer(mintCntX) = value
+        Else
+            Array.Copy(buffer, 1, buffer, 0, buffer.Length - 1)
+            buffer(buffer.Length - 1) = value
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Waits until the given time, returning early once the worker is cancelled or the form closes.
+    ''' </summary>
+    Private Sub WaitUntil(ByVal dteUntil As DateTime, ByVal worker As System.ComponentModel.BackgroundWorker)
+        Do While Now < dteUntil AndAlso Not worker.CancellationPending AndAlso Not mblnAppEndFlg
+            System.Threading.Thread.Sleep(100)
+        Loop
+    End Sub
+
+    ''' <summary>
     ''' 통신개시
     ''' </summary>
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click

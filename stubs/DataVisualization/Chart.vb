@@ -9,8 +9,8 @@ Public Class Chart
     Inherits Control
     Implements ISupportInitialize
 
-    Public ReadOnly Property ChartAreas As New ChartAreaCollection
-    Public ReadOnly Property Series As New SeriesCollection
+    Public ReadOnly Property ChartAreas As New ElementCollection(Of ChartArea)(Me)
+    Public ReadOnly Property Series As New ElementCollection(Of Series)(Me)
     Public ReadOnly Property Legends As New Collection(Of Legend)
     Public ReadOnly Property Titles As New Collection(Of Object)
     Public ReadOnly Property Annotations As New Collection(Of CalloutAnnotation)
@@ -84,28 +84,50 @@ Public Class Chart
     End Sub
 End Class
 
-Public Class ChartAreaCollection
-    Inherits Collection(Of ChartArea)
+''' <summary>
+''' Chart areas or series, found by index or by name. What changes in them repaints the chart,
+''' as the real control does.
+''' </summary>
+Public Class ElementCollection(Of T As ChartElement)
+    Inherits Collection(Of T)
 
-    Default Public Overloads ReadOnly Property Item(ByVal name As String) As ChartArea
+    Private ReadOnly mChart As Chart
+
+    Friend Sub New(ByVal chart As Chart)
+        mChart = chart
+    End Sub
+
+    Default Public Overloads ReadOnly Property Item(ByVal name As String) As T
         Get
-            For Each area As ChartArea In Me
-                If area.Name = name Then Return area
+            For Each element As T In Me
+                If element.Name = name Then Return element
             Next
-            Throw New ArgumentException("No chart area named " & name)
+            Throw New ArgumentException("No chart element named " & name)
         End Get
     End Property
+
+    Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As T)
+        item.Chart = mChart
+        MyBase.InsertItem(index, item)
+        mChart.Invalidate()
+    End Sub
+
+    Protected Overrides Sub ClearItems()
+        MyBase.ClearItems()
+        mChart.Invalidate()
+    End Sub
 End Class
 
-Public Class SeriesCollection
-    Inherits Collection(Of Series)
+Public MustInherit Class ChartElement
+    Implements IDisposable
 
-    Default Public Overloads ReadOnly Property Item(ByVal name As String) As Series
-        Get
-            For Each s As Series In Me
-                If s.Name = name Then Return s
-            Next
-            Throw New ArgumentException("No series named " & name)
-        End Get
-    End Property
+    Friend Chart As Chart
+    Public Property Name As String = ""
+
+    Friend Sub Changed()
+        If Chart IsNot Nothing Then Chart.Invalidate()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
 End Class

@@ -69,26 +69,37 @@ Public Enum LineAnchorCapStyle
 End Enum
 
 Public Class ChartArea
-    Implements IDisposable
+    Inherits ChartElement
 
-    Public Property Name As String = ""
-    Public Property Visible As Boolean = True
+    Private mVisible As Boolean = True
+
+    Public Property Visible As Boolean
+        Get
+            Return mVisible
+        End Get
+        Set(ByVal value As Boolean)
+            mVisible = value
+            Changed()
+        End Set
+    End Property
     Public Property BackColor As Color = Color.White
     Public Property BackSecondaryColor As Color = Color.Empty
     Public Property BackGradientStyle As GradientStyle
-    Public ReadOnly Property AxisX As New Axis
-    Public ReadOnly Property AxisY As New Axis
-    Public ReadOnly Property AxisY2 As New Axis
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-    End Sub
+    Public ReadOnly Property AxisX As New Axis(Me)
+    Public ReadOnly Property AxisY As New Axis(Me)
+    Public ReadOnly Property AxisY2 As New Axis(Me)
 End Class
 
 Public Class Axis
+    Private ReadOnly mArea As ChartArea
     Private mMinimum As Double = Double.NaN
     Private mMaximum As Double = Double.NaN
     Private mSpanMin As Double = Double.NaN
     Private mSpanMax As Double = Double.NaN
+
+    Friend Sub New(ByVal area As ChartArea)
+        mArea = area
+    End Sub
 
     Public Property Enabled As AxisEnabled
     Public Property Interval As Double
@@ -110,6 +121,7 @@ Public Class Axis
         End Get
         Set(ByVal value As Double)
             mMinimum = value
+            mArea.Changed()
         End Set
     End Property
 
@@ -119,6 +131,7 @@ Public Class Axis
         End Get
         Set(ByVal value As Double)
             mMaximum = value
+            mArea.Changed()
         End Set
     End Property
 
@@ -168,19 +181,25 @@ Public Class AxisScrollBar
 End Class
 
 Public Class Series
-    Implements IDisposable
+    Inherits ChartElement
 
-    Public Property Name As String = ""
-    Public Property Enabled As Boolean = True
+    Private mEnabled As Boolean = True
+
+    Public Property Enabled As Boolean
+        Get
+            Return mEnabled
+        End Get
+        Set(ByVal value As Boolean)
+            mEnabled = value
+            Changed()
+        End Set
+    End Property
     Public Property ChartType As SeriesChartType = SeriesChartType.Line
     Public Property Color As Color = Color.Empty
     Public Property BorderWidth As Integer = 1
     Public Property BorderDashStyle As ChartDashStyle = ChartDashStyle.Solid
     Public Property YAxisType As AxisType = AxisType.Primary
-    Public ReadOnly Property Points As New DataPointCollection
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-    End Sub
+    Public ReadOnly Property Points As New DataPointCollection(Me)
 End Class
 
 Public Class DataPoint
@@ -189,7 +208,18 @@ Public Class DataPoint
 End Class
 
 Public Class DataPointCollection
-    Inherits Collections.ObjectModel.Collection(Of DataPoint)
+    Inherits Collection(Of DataPoint)
+
+    Private ReadOnly mSeries As Series
+
+    Friend Sub New(ByVal series As Series)
+        mSeries = series
+    End Sub
+
+    Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As DataPoint)
+        MyBase.InsertItem(index, item)
+        mSeries.Changed()
+    End Sub
 
     ''' <summary>
     ''' Replaces the points with copies of the given values: one point per X value, its Y taken at
