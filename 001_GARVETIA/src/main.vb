@@ -784,8 +784,9 @@ Public Class Main
             SetError(ErrorType.NONE, 0, "")
 
             If Model = ThermoModel.E5CC Then
+                ' E5CC holds I in tenths, as GetI reads it back.
                 'コマンド電文作成
-                Command = WriteModbus(UnitType.THERMOSTAT, UnitNo, CmdType.SetI, Value)
+                Command = WriteModbus(UnitType.THERMOSTAT, UnitNo, CmdType.SetI, Value, 1)
             Else
                 ' A negative RTValue triggers the decimal-point query. On failure nothing is
                 ' written and the query's error is returned.
@@ -796,7 +797,7 @@ Public Class Main
                     End If
                 End If
                 'コマンド電文作成
-                Command = WriteModbus(UnitType.THERMOSTAT, UnitNo, CmdType.SetI, Value)
+                Command = WriteModbus(UnitType.THERMOSTAT, UnitNo, CmdType.SetI, Value, RTValue)
             End If
 
             '送信・受信
