@@ -4,11 +4,17 @@
 Public Class Units
     Implements IDisposable
 
-    Public Shared ReadOnly Dir As String = "/tmp/garvetia-tests"
-    Public Shared ReadOnly Port As String = Dir & "/port"
+    Public Shared Dir As String
+    Public Shared Port As String
 
     Public Sub New()
-        Run("start 1:E5CC 2:E5CN 7:SDC15")
+        Me.New("/tmp/garvetia-tests", "/tmp/garvetia-tests/port", "1:E5CC 2:E5CN 7:SDC15")
+    End Sub
+
+    Protected Sub New(ByVal unitsDir As String, ByVal unitsPort As String, ByVal models As String)
+        Dir = unitsDir
+        Port = unitsPort
+        Run("start " & models)
     End Sub
 
     Public Shared Sub Run(ByVal args As String)
