@@ -28,6 +28,7 @@ Public MustInherit Class ProgramTest
 
     Private Shared ReadOnly mIni As Byte() = IO.File.ReadAllBytes(Bridaza.comModule.GetIniFilePath().Replace("\", "/"))
     Private ReadOnly mAnswers As New Queue(Of DialogResult)
+    Private ReadOnly mUnexpected As New List(Of String)
     Private WithEvents mTimer As New Timer With {.Interval = 200}
 
     Protected Sub New()
@@ -50,6 +51,11 @@ Public MustInherit Class ProgramTest
         Return Application.OpenForms.OfType(Of T)().LastOrDefault()
     End Function
 
+    ''' <summary>Clicks the control as the user does (a check box toggles first).</summary>
+    Public Shared Sub Click(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>The next message box the program shows is answered with this result.</summary>
     Protected Sub Answer(ByVal result As DialogResult)
         mAnswers.Enqueue(result)
@@ -67,8 +73,10 @@ Public MustInherit Class ProgramTest
 
     Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If f.GetType().Name = "MessageBoxForm" AndAlso mAnswers.Count > 0 Then
-                f.DialogResult = mAnswers.Dequeue()
+            If f.GetType().Name = "MessageBoxForm" Then
+                ' A message box no test step asked for is closed and reported.
+                If mAnswers.Count = 0 Then mUnexpected.Add(f.Text)
+                f.DialogResult = If(mAnswers.Count > 0, mAnswers.Dequeue(), DialogResult.Cancel)
             ElseIf f.Modal AndAlso mModal.Count > 0 AndAlso mModal(0)(f) Then
                 mModal.RemoveAt(0)
             End If
@@ -102,5 +110,6 @@ Public MustInherit Class ProgramTest
         Next
         mTimer.Dispose()
         Bridaza.comModule.TkhMain?.Close()
+        Assert.Empty(mUnexpected)
     End Sub
 End Class

@@ -59,7 +59,6 @@ Public Class Chart
         g.SetClip(rect)
         For Each axis As Axis In New Axis() {area.AxisY, area.AxisY2}
             Dim type As AxisType = If(axis Is area.AxisY, AxisType.Primary, AxisType.Secondary)
-            axis.SetSpan(Series, type)
             Dim yMin As Double = axis.Minimum, yMax As Double = axis.Maximum
             If Double.IsNaN(yMin) OrElse Double.IsNaN(yMax) OrElse yMax <= yMin Then Continue For
             For Each s As Series In Series

@@ -94,8 +94,6 @@ Public Class Axis
     Private ReadOnly mArea As ChartArea
     Private mMinimum As Double = Double.NaN
     Private mMaximum As Double = Double.NaN
-    Private mSpanMin As Double = Double.NaN
-    Private mSpanMax As Double = Double.NaN
 
     Friend Sub New(ByVal area As ChartArea)
         mArea = area
@@ -113,11 +111,11 @@ Public Class Axis
     Public Property ScrollBar As New AxisScrollBar
 
     ''' <summary>
-    ''' NaN makes the bound automatic; an automatic bound reads as the data span last painted.
+    ''' NaN makes the bound automatic: a Y axis then spans the values of the enabled series on it.
     ''' </summary>
     Public Property Minimum As Double
         Get
-            Return If(Double.IsNaN(mMinimum), mSpanMin, mMinimum)
+            Return If(Double.IsNaN(mMinimum), Span(False), mMinimum)
         End Get
         Set(ByVal value As Double)
             mMinimum = value
@@ -127,7 +125,7 @@ Public Class Axis
 
     Public Property Maximum As Double
         Get
-            Return If(Double.IsNaN(mMaximum), mSpanMax, mMaximum)
+            Return If(Double.IsNaN(mMaximum), Span(True), mMaximum)
         End Get
         Set(ByVal value As Double)
             mMaximum = value
@@ -135,23 +133,25 @@ Public Class Axis
         End Set
     End Property
 
-    Friend Sub SetSpan(ByVal series As IEnumerable(Of Series), ByVal type As AxisType)
-        mSpanMin = Double.NaN
-        mSpanMax = Double.NaN
-        For Each s As Series In series
+    Private Function Span(ByVal upper As Boolean) As Double
+        Dim low As Double = Double.NaN, high As Double = Double.NaN
+        If mArea.Chart Is Nothing OrElse Me Is mArea.AxisX Then Return Double.NaN
+        Dim type As AxisType = If(Me Is mArea.AxisY, AxisType.Primary, AxisType.Secondary)
+        For Each s As Series In mArea.Chart.Series
             If Not s.Enabled OrElse s.YAxisType <> type Then Continue For
             For Each p As DataPoint In s.Points
                 Dim y As Double = p.YValues(0)
                 If Double.IsNaN(y) OrElse Double.IsInfinity(y) Then Continue For
-                If Double.IsNaN(mSpanMin) OrElse y < mSpanMin Then mSpanMin = y
-                If Double.IsNaN(mSpanMax) OrElse y > mSpanMax Then mSpanMax = y
+                If Double.IsNaN(low) OrElse y < low Then low = y
+                If Double.IsNaN(high) OrElse y > high Then high = y
             Next
         Next
-        If mSpanMin = mSpanMax Then
-            mSpanMin -= 1
-            mSpanMax += 1
+        If low = high Then
+            low -= 1
+            high += 1
         End If
-    End Sub
+        Return If(upper, high, low)
+    End Function
 End Class
 
 Public Class Grid
