@@ -37,13 +37,22 @@ Public MustInherit Class ProgramTest
         mTimer.Start()
     End Sub
 
+    ''' <summary>
+    ''' Runs a message loop until the condition holds or the time runs out. DoEvents is not used: it
+    ''' does not return while the workers keep the queue busy.
+    ''' </summary>
     Public Shared Function PumpUntil(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 20) As Boolean
         Dim until As DateTime = Now.AddSeconds(seconds)
-        Do
-            Application.DoEvents()
-            If condition() Then Return True
-            Threading.Thread.Sleep(20)
-        Loop While Now < until
+        Using context As New ApplicationContext, tick As New Timer With {.Interval = 20}
+            AddHandler tick.Tick, Sub()
+                                      If condition() OrElse Now >= until Then
+                                          tick.Stop()
+                                          context.ExitThread()
+                                      End If
+                                  End Sub
+            tick.Start()
+            Application.Run(context)
+        End Using
         Return condition()
     End Function
 
@@ -87,6 +96,8 @@ Public MustInherit Class ProgramTest
     ''' Settings screen, Connect, Exec: the monitor as the program opens it, once it shows values.
     ''' </summary>
     Protected Function StartMonitor() As Bridaza.frmGraph
+        ' The monitor's workers report back through this thread's context, as in the program.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Dim settings As New Bridaza.frmSetIniEx
         settings.Show()
         Assert.True(PumpUntil(Function() settings.Visible))
