@@ -20,7 +20,7 @@ End Class
 
 ''' <summary>
 ''' Drives the program's forms from a test: pumps their messages, answers its message boxes and
-''' closes what is left open. Each test starts from the shipped INI.
+''' closes what is left open. Each test starts from the shipped INI and fresh units.
 ''' </summary>
 <Collection("Program")>
 Public MustInherit Class ProgramTest
@@ -32,6 +32,7 @@ Public MustInherit Class ProgramTest
     Private WithEvents mTimer As New Timer With {.Interval = 200}
 
     Protected Sub New()
+        Units.Run("start " & ProgramUnits.Models)
         IO.File.WriteAllBytes(Bridaza.comModule.GetIniFilePath().Replace("\", "/"), mIni)
         IO.File.Delete(Application.StartupPath & "/Work/BridazaTemp.csv")
         mTimer.Start()
@@ -44,11 +45,9 @@ Public MustInherit Class ProgramTest
     Public Shared Function PumpUntil(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 20) As Boolean
         Dim until As DateTime = Now.AddSeconds(seconds)
         Using context As New ApplicationContext, tick As New Timer With {.Interval = 20}
+            ' Within a dialog's own loop the exit does nothing, so it is asked for again on each tick.
             AddHandler tick.Tick, Sub()
-                                      If condition() OrElse Now >= until Then
-                                          tick.Stop()
-                                          context.ExitThread()
-                                      End If
+                                      If condition() OrElse Now >= until Then context.ExitThread()
                                   End Sub
             tick.Start()
             Application.Run(context)
