@@ -16,21 +16,16 @@ End Enum
 Public Enum ChartDashStyle
     NotSet
     Dash
-    DashDot
-    DashDotDot
-    Dot
     Solid
 End Enum
 
 Public Enum GradientStyle
     None
-    LeftRight
     TopBottom
 End Enum
 
 Public Enum LabelAutoFitStyles
     None = 0
-    IncreaseFont = 1
     DecreaseFont = 2
 End Enum
 
@@ -41,30 +36,21 @@ End Enum
 
 Public Enum Docking
     Top
-    Right
-    Bottom
-    Left
 End Enum
 
 Public Enum LegendStyle
-    Column
-    Row
     Table
 End Enum
 
 Public Enum ScrollBarButtonStyles
-    None = 0
     SmallScroll = 1
 End Enum
 
 Public Enum CalloutStyle
-    SimpleLine
     Borderline
 End Enum
 
 Public Enum LineAnchorCapStyle
-    None
-    Arrow
     Diamond
 End Enum
 
@@ -83,7 +69,7 @@ Public Class ChartArea
         End Set
     End Property
     Public Property BackColor As Color = Color.White
-    Public Property BackSecondaryColor As Color = Color.Empty
+    Public Property BackSecondaryColor As Color
     Public Property BackGradientStyle As GradientStyle
     Public ReadOnly Property AxisX As New Axis(Me)
     Public ReadOnly Property AxisY As New Axis(Me)
@@ -101,9 +87,9 @@ Public Class Axis
 
     Public Property Enabled As AxisEnabled
     Public Property Interval As Double
-    Public Property IsMarginVisible As Boolean = True
-    Public Property IsLabelAutoFit As Boolean = True
-    Public Property IsStartedFromZero As Boolean = True
+    Public Property IsMarginVisible As Boolean
+    Public Property IsLabelAutoFit As Boolean
+    Public Property IsStartedFromZero As Boolean
     Public Property LabelAutoFitStyle As LabelAutoFitStyles
     Public ReadOnly Property MajorGrid As New Grid
     Public ReadOnly Property LabelStyle As New LabelStyle
@@ -156,28 +142,28 @@ End Class
 
 Public Class Grid
     Public Property Interval As Double
-    Public Property LineColor As Color = Color.Black
-    Public Property LineDashStyle As ChartDashStyle = ChartDashStyle.Solid
+    Public Property LineColor As Color
+    Public Property LineDashStyle As ChartDashStyle
 End Class
 
 Public Class LabelStyle
-    Public Property ForeColor As Color = Color.Black
+    Public Property ForeColor As Color
 End Class
 
 Public Class AxisScaleView
     Public Property Position As Double = Double.NaN
     Public Property Size As Double = Double.NaN
-    Public Property SmallScrollSize As Double = Double.NaN
-    Public Property Zoomable As Boolean = True
+    Public Property SmallScrollSize As Double
+    Public Property Zoomable As Boolean
 End Class
 
 Public Class AxisScrollBar
-    Public Property Size As Double = 14
+    Public Property Size As Double
     Public Property ButtonStyle As ScrollBarButtonStyles
-    Public Property IsPositionedInside As Boolean = True
-    Public Property BackColor As Color = Color.Empty
-    Public Property ButtonColor As Color = Color.Empty
-    Public Property LineColor As Color = Color.Empty
+    Public Property IsPositionedInside As Boolean
+    Public Property BackColor As Color
+    Public Property ButtonColor As Color
+    Public Property LineColor As Color
 End Class
 
 Public Class Series
@@ -194,16 +180,15 @@ Public Class Series
             Changed()
         End Set
     End Property
-    Public Property ChartType As SeriesChartType = SeriesChartType.Line
+    Public Property ChartType As SeriesChartType
     Public Property Color As Color = Color.Empty
     Public Property BorderWidth As Integer = 1
-    Public Property BorderDashStyle As ChartDashStyle = ChartDashStyle.Solid
+    Public Property BorderDashStyle As ChartDashStyle
     Public Property YAxisType As AxisType = AxisType.Primary
     Public ReadOnly Property Points As New DataPointCollection(Me)
 End Class
 
 Public Class DataPoint
-    Public Property AxisLabel As String = ""
     Public Property YValues As Double()
 End Class
 
@@ -223,35 +208,19 @@ Public Class DataPointCollection
 
     ''' <summary>
     ''' Replaces the points with copies of the given values: one point per X value, its Y taken at
-    ''' the same index of each Y array.
+    ''' the same index of each Y array. Only the Y values are kept.
     ''' </summary>
     Public Sub DataBindXY(ByVal xValue As IEnumerable, ByVal ParamArray yValues As IEnumerable())
         Clear()
-        Dim ys As New List(Of List(Of Object))
-        For Each y As IEnumerable In yValues
-            Dim values As New List(Of Object)
-            For Each v As Object In y
-                values.Add(v)
-            Next
-            ys.Add(values)
-        Next
-        Dim i As Integer = 0
-        For Each x As Object In xValue
-            Dim p As New DataPoint With {.AxisLabel = Convert.ToString(x), .YValues = New Double(ys.Count - 1) {}}
-            For j As Integer = 0 To ys.Count - 1
-                p.YValues(j) = Convert.ToDouble(ys(j)(i))
-            Next
-            Add(p)
-            i += 1
+        Dim ys As Object()() = yValues.Select(Function(y) y.Cast(Of Object)().ToArray()).ToArray()
+        For i As Integer = 0 To xValue.Cast(Of Object)().Count() - 1
+            Dim index As Integer = i
+            Add(New DataPoint With {.YValues = ys.Select(Function(y) Convert.ToDouble(y(index))).ToArray()})
         Next
     End Sub
 
     Public Function AddXY(ByVal xValue As Object, ByVal ParamArray yValue As Object()) As Integer
-        Dim p As New DataPoint With {.AxisLabel = Convert.ToString(xValue), .YValues = New Double(yValue.Length - 1) {}}
-        For j As Integer = 0 To yValue.Length - 1
-            p.YValues(j) = Convert.ToDouble(yValue(j))
-        Next
-        Add(p)
+        Add(New DataPoint With {.YValues = yValue.Select(Function(y) Convert.ToDouble(y)).ToArray()})
         Return Count - 1
     End Function
 End Class
@@ -263,17 +232,17 @@ Public Class Legend
     Public Property Docking As Docking
     Public Property LegendStyle As LegendStyle
     Public Property ItemColumnSpacing As Integer
-    Public Property BackColor As Color = Color.Empty
+    Public Property BackColor As Color
 
     Public Sub Dispose() Implements IDisposable.Dispose
     End Sub
 End Class
 
 Public Class CalloutAnnotation
-    Public Property Name As String = ""
-    Public Property Text As String = ""
-    Public Property AnchorX As Double = Double.NaN
-    Public Property AnchorY As Double = Double.NaN
+    Public Property Name As String
+    Public Property Text As String
+    Public Property AnchorX As Double
+    Public Property AnchorY As Double
     Public Property AnchorOffsetX As Double
     Public Property AnchorOffsetY As Double
     Public Property AnchorDataPoint As DataPoint
@@ -282,6 +251,6 @@ Public Class CalloutAnnotation
     Public Property AllowAnchorMoving As Boolean
     Public Property AllowMoving As Boolean
     Public Property AllowSelecting As Boolean
-    Public Property ClipToChartArea As String = ""
-    Public Property BackColor As Color = Color.Empty
+    Public Property ClipToChartArea As String
+    Public Property BackColor As Color
 End Class

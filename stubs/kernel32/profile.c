@@ -52,12 +52,11 @@ static const char *skip_blanks(const char *p, const char *end)
     return p;
 }
 
-/* Finds the key in its section. On success gives the start and end of the value text and of
- * the whole line; returns 0 when missing. *sect_end is the end of the section (or of the file),
- * or NULL when the section is missing. */
+/* Finds the key in its section. On success gives the start and end of the value text; returns 0
+ * when missing. *sect_end is the end of the section (or of the file), or NULL when the section
+ * is missing. */
 static int find_key(const char *data, size_t len, const char *section, const char *key,
-                    const char **val, const char **val_end,
-                    const char **line, const char **line_end, const char **sect_end)
+                    const char **val, const char **val_end, const char **sect_end)
 {
     const char *p = data, *end = data + len;
     int in_section = 0;
@@ -86,8 +85,6 @@ static int find_key(const char *data, size_t len, const char *section, const cha
             if (eq && (size_t)(k - s) == strlen(key) && strncasecmp(s, key, k - s) == 0) {
                 *val = skip_blanks(eq + 1, e);
                 *val_end = e;
-                *line = p;
-                *line_end = next;
                 return 1;
             }
         }
@@ -98,51 +95,55 @@ static int find_key(const char *data, size_t len, const char *section, const cha
     return 0;
 }
 
+/* Copies the key's value (cut to size - 1 characters, NUL-ended) into buf; returns its length,
+ * or -1 when the file, the section or the key is missing. */
+static int read_value(const char *section, const char *key, char *buf, unsigned int size, const char *path)
+{
+    size_t len, n;
+    const char *val, *val_end, *sect_end;
+    char *data = read_file(path, &len);
+    int found = data && section && key && find_key(data, len, section, key, &val, &val_end, &sect_end);
+
+    if (found) {
+        n = val_end - val;
+        if (n > size - 1)
+            n = size - 1;
+        memcpy(buf, val, n);
+        buf[n] = '\0';
+    }
+    free(data);
+    return found ? (int)n : -1;
+}
+
 unsigned int GetPrivateProfileString(const char *section, const char *key, const char *def,
                                      char *buf, unsigned int size, const char *path)
 {
-    size_t len, n;
-    const char *val = NULL, *val_end = NULL, *line, *line_end, *sect_end;
-    char *data = read_file(path, &len);
+    int n;
 
-    if (!buf || size == 0) {
-        free(data);
+    if (!buf || size == 0)
         return 0;
+    n = read_value(section, key, buf, size, path);
+    if (n < 0) {
+        strncpy(buf, def ? def : "", size - 1);
+        buf[size - 1] = '\0';
+        n = (int)strlen(buf);
     }
-    if (!data || !section || !key || !find_key(data, len, section, key, &val, &val_end, &line, &line_end, &sect_end)) {
-        val = def ? def : "";
-        val_end = val + strlen(val);
-    }
-    n = val_end - val;
-    if (n > size - 1)
-        n = size - 1;
-    memcpy(buf, val, n);
-    buf[n] = '\0';
-    free(data);
     return (unsigned int)n;
 }
 
 unsigned int GetPrivateProfileInt(const char *section, const char *key, int def, const char *path)
 {
     char buf[64];
-    char *data;
-    size_t len;
-    const char *val, *val_end, *line, *line_end, *sect_end;
-    int found;
 
-    data = read_file(path, &len);
-    found = data && section && key && find_key(data, len, section, key, &val, &val_end, &line, &line_end, &sect_end);
-    free(data);
-    if (!found)
+    if (read_value(section, key, buf, sizeof buf, path) < 0)
         return (unsigned int)def;
-    GetPrivateProfileString(section, key, "", buf, sizeof buf, path);
     return (unsigned int)strtol(buf, NULL, 10);
 }
 
 int WritePrivateProfileString(const char *section, const char *key, const char *value, const char *path)
 {
     size_t len;
-    const char *val, *val_end, *line, *line_end, *sect_end;
+    const char *val, *val_end, *sect_end;
     char *data = read_file(path, &len);
     FILE *f;
 
@@ -159,7 +160,7 @@ int WritePrivateProfileString(const char *section, const char *key, const char *
         free(data);
         return 0;
     }
-    if (find_key(data, len, section, key, &val, &val_end, &line, &line_end, &sect_end)) {
+    if (find_key(data, len, section, key, &val, &val_end, &sect_end)) {
         /* Replace the value, keeping the key as written and the line's own ending. */
         fwrite(data, 1, val - data, f);
         fputs(value, f);
