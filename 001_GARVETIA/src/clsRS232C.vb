@@ -542,22 +542,26 @@ Public MustInherit Class clsRS232C
 
     ''' <summary>
     ''' Only the first error since the last clear is kept. Later calls are ignored until SetError is
-    ''' called with NONE, so callers clear it before any operation whose result they check.
+    ''' called with NONE, so callers clear it before any operation whose result they check. The
+    ''' lock keeps type, code and description together when the line error event sets them from
+    ''' its own thread.
     ''' </summary>
     Friend Sub SetError(ByVal type As clsCom.ErrorType, ByVal code As Integer, ByVal message As String)
 
-        If type = clsCom.ErrorType.NONE Then
-            ErrType = clsCom.ErrorType.NONE
-            ErrCode = 0
-            ErrDescription = ""
-            Exit Sub
-        ElseIf ErrType <> clsCom.ErrorType.NONE Then
-            Exit Sub
-        End If
+        SyncLock Me
+            If type = clsCom.ErrorType.NONE Then
+                ErrType = clsCom.ErrorType.NONE
+                ErrCode = 0
+                ErrDescription = ""
+                Exit Sub
+            ElseIf ErrType <> clsCom.ErrorType.NONE Then
+                Exit Sub
+            End If
 
-        ErrType = type
-        ErrCode = code
-        ErrDescription = message
+            ErrType = type
+            ErrCode = code
+            ErrDescription = message
+        End SyncLock
 
     End Sub
 

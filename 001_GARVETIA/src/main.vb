@@ -11,7 +11,9 @@ Public Class Main
     Public Const InterfaceId As String = "31fe2a26-0105-48f7-824f-ddc5c1e8603f"
     Public Const EventsId As String = "0fd7542b-509f-4882-8597-6e4b8c9c9205"
 
-    Dim Exclusive As Boolean = False
+    ' 1 while a call holds the line, 0 when it is free; taken with Interlocked so that two threads
+    ' cannot both pass the test.
+    Dim Exclusive As Integer = 0
     Dim crc_table() As UInt16
 
     Public Sub New()
@@ -271,9 +273,8 @@ Public Class Main
         Try
             ' The call busy-waits until no other call is in progress. Finally clears the flag on
             ' every exit, including early Return and exceptions.
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             'コマンド電文作成
@@ -292,8 +293,9 @@ Public Class Main
             ' Inside Catch, the VB Err object carries the exception, so Err.Number gives the code
             ' reported with SYSTEM.
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
+            Return ErrType
         Finally
-            Exclusive = False
+            Exclusive = 0
         End Try
 
     End Function
@@ -313,9 +315,8 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             'コマンド電文作成
@@ -332,8 +333,9 @@ Public Class Main
 
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
+            Return ErrType
         Finally
-            Exclusive = False
+            Exclusive = 0
         End Try
 
     End Function
@@ -352,9 +354,8 @@ Public Class Main
         Dim Rcvdata As String = ""
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             'コマンド電文作成
@@ -372,8 +373,9 @@ Public Class Main
 
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
+            Return ErrType
         Finally
-            Exclusive = False
+            Exclusive = 0
         End Try
 
     End Function
@@ -392,9 +394,8 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             If UnitType = UnitType.THERMOSTAT Then
@@ -429,8 +430,9 @@ Public Class Main
 
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
+            Return ErrType
         Finally
-            Exclusive = False
+            Exclusive = 0
         End Try
 
     End Function
@@ -450,9 +452,8 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
 
             If UnitType = UnitType.THERMOSTAT Then
                 '現在の状態を取得
@@ -482,8 +483,9 @@ Public Class Main
             Return ErrType
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
+            Return ErrType
         Finally
-            Exclusive = False
+            Exclusive = 0
         End Try
 
     End Function
@@ -494,9 +496,8 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             'コマンド電文作成
@@ -513,8 +514,9 @@ Public Class Main
 
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
+            Return ErrType
         Finally
-            Exclusive = False
+            Exclusive = 0
         End Try
 
     End Function
@@ -526,9 +528,8 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             'コマンド電文作成
@@ -545,8 +546,9 @@ Public Class Main
 
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
+            Return ErrType
         Finally
-            Exclusive = False
+            Exclusive = 0
         End Try
 
     End Function
@@ -565,9 +567,8 @@ Public Class Main
         Dim Rcvdata As String = ""
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
 
             SetError(ErrorType.NONE, 0, "")
 
@@ -588,7 +589,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             ' The result is set in Finally, so an exception path also returns the SYSTEM error.
             GetRev = ErrType
         End Try
@@ -609,9 +610,8 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             'コマンド電文作成
@@ -628,8 +628,9 @@ Public Class Main
 
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
+            Return ErrType
         Finally
-            Exclusive = False
+            Exclusive = 0
         End Try
 
 
@@ -648,9 +649,8 @@ Public Class Main
         Dim Rcvdata As String = ""
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
 
             SetError(ErrorType.NONE, 0, "")
 
@@ -667,7 +667,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             GetP = ErrType
         End Try
 
@@ -688,9 +688,8 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             'コマンド電文作成
@@ -706,7 +705,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             SetP = ErrType
         End Try
 
@@ -727,9 +726,8 @@ Public Class Main
 
         Try
             '状態取得 E5CC以外のときに使用
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
             Value = 0
             'コマンド電文作成
@@ -757,7 +755,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             GetI = ErrType
         End Try
 
@@ -778,9 +776,8 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             If Model = ThermoModel.E5CC Then
@@ -810,7 +807,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             SetI = ErrType
         End Try
 
@@ -829,9 +826,8 @@ Public Class Main
         Dim Rcvdata As String = ""
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             Value = 0
@@ -855,7 +851,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             GetD = ErrType
         End Try
 
@@ -876,10 +872,9 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
 
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             ' The decimal-point position must be known before the frame is built, because it
@@ -903,7 +898,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             SetD = ErrType
         End Try
     End Function
@@ -921,9 +916,8 @@ Public Class Main
         Dim Rcvdata As String = ""
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             'コマンド電文作成
@@ -934,6 +928,10 @@ Public Class Main
 
             'CRCチェック・データ変換
             ProcResult(CmdType.GetPID, Rcvdata, Value)
+            ' A failed PID exchange is returned before the decimal-point query clears its error.
+            If ErrType <> ErrorType.NONE Then
+                Return ErrType
+            End If
 
             ' The decimal-point query comes after the PID exchange. If it fails, Value is returned
             ' with only P scaled.
@@ -959,7 +957,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             GetPID = ErrType
         End Try
 
@@ -981,9 +979,8 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             For i = 0 To 2
@@ -1024,7 +1021,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             SetPID = ErrType
         End Try
 
@@ -1046,9 +1043,8 @@ Public Class Main
         Dim Value1 As Double
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             ' PrvGetRT neither takes nor releases Exclusive. That is what lets the I, D and PID
             ' methods call it while they hold the flag; calling GetRT from them would spin
             ' forever.
@@ -1056,7 +1052,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             GetRT = ErrType
         End Try
 
@@ -1075,9 +1071,8 @@ Public Class Main
         Dim Rcvdata As String = ""
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             Value = 0
@@ -1094,7 +1089,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             GetStatus = ErrType
         End Try
 
@@ -1115,9 +1110,8 @@ Public Class Main
         Dim ret As Double
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             Value = 0
@@ -1136,7 +1130,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             GetDispChar = ErrType
         End Try
 
@@ -1158,9 +1152,8 @@ Public Class Main
         Dim dummy As Double = 0
 
         Try
-            While Exclusive = True '排他制御
+            While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
-            Exclusive = True
             SetError(ErrorType.NONE, 0, "")
 
             '存在しないアドレスへの書き込みにより判定
@@ -1190,7 +1183,7 @@ Public Class Main
         Catch ex As System.Exception
             SetError(ErrorType.SYSTEM, Err.Number, ex.Message)
         Finally
-            Exclusive = False
+            Exclusive = 0
             GetThermoModel = ErrType
         End Try
 
@@ -1205,9 +1198,10 @@ Public Class Main
         Dim Rcvdata As String = ""
         Dim dummy As Double = 0
 
-        ' ModeChange does not take Exclusive. Only callers that already hold it use it.
-        SetError(ErrorType.NONE, 0, "")
+        ' ModeChange does not take Exclusive. Only callers that already hold it use it. Only ModeOn
+        ' clears the error state: ModeOff follows the protect write and keeps its error.
         If Mode = True Then
+            SetError(ErrorType.NONE, 0, "")
             'コマンド電文作成
             Command = WriteModbus(UnitType, unitno, CmdType.ModeOn)
             '送信・受信
@@ -1604,23 +1598,23 @@ Public Class Main
         Select Case CmdType
             ' Expected reply sizes in bytes: a one-register read is address, function, byte count,
             ' two data bytes and two CRC bytes, 7 in all. Three registers make 11 and two make 9.
-            ' Writes with 06 or 10 are echoed in 8 bytes. datalen1 is the shorter length used when
-            ' byte 1 equals the exception function code in ch.
+            ' Writes with 06 or 10 are echoed in 8 bytes. datalen1 is the exception reply's length
+            ' (address, function, code and CRC: 5 bytes), used when byte 1 equals ch.
             Case CmdType.GetPv, CmdType.GetSv, CmdType.GetRev, CmdType.GetP, CmdType.GetI, _
                   CmdType.GetD, CmdType.GetRT, CmdType.GetDispChar
                 ch = "83"
                 datalen2 = 7
-                datalen1 = 4
+                datalen1 = 5
 
             Case CmdType.GetPID
                 ch = "83"
                 datalen2 = 11
-                datalen1 = 4
+                datalen1 = 5
 
             Case CmdType.GetStatus
                 ch = "83"
                 datalen2 = 9
-                datalen1 = 4
+                datalen1 = 5
 
             Case CmdType.ModeOff, _
             CmdType.ModeOn, _

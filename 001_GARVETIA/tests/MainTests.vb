@@ -44,6 +44,23 @@ Public Class MainTests
         Assert.Equal(ErrorType.NONE, mMain.GetPv(UnitType.DENSIMETER, 7, pv))
         Assert.InRange(pv, 10.0, 15.0)
         Assert.Contains("7 03 238D 00-01", Units.Log())
+
+        ' Two threads calling at once take turns on the line: each reads its own unit's value.
+        Assert.Equal(ErrorType.NONE, mMain.SetSv(UnitType.THERMOSTAT, 2, 30))
+        Dim wrong As Integer = 0
+        Dim reader As Action(Of Integer) = Sub(unit)
+                                              Dim value As Double
+                                              For i As Integer = 1 To 20
+                                                  If mMain.GetSv(UnitType.THERMOSTAT, unit, value) <> ErrorType.NONE OrElse value <> 20 + 5 * unit Then
+                                                      Threading.Interlocked.Increment(wrong)
+                                                  End If
+                                              Next
+                                          End Sub
+        Dim other As New Threading.Thread(Sub() reader(2))
+        other.Start()
+        reader(1)
+        other.Join()
+        Assert.Equal(0, wrong)
     End Sub
 
     <Fact>
@@ -72,6 +89,11 @@ Public Class MainTests
         Assert.Equal("1 06 0000 06-00", log(at + 1))
         Assert.Contains("1 10 2500 00-03-06-00-00-00-00-00-00", log)
         Assert.Contains("7 10 1389 00-01-02-00-03", log)
+
+        ' A refused protect write is reported although the mode switch after it succeeds.
+        Assert.Equal(ErrorType.PROTOCOL, mMain.ProtectOn(UnitType.THERMOSTAT, 7))
+        Assert.Equal(2, mMain.ErrCode)
+        Assert.Equal("7 06 0000 06-00", Units.Log().Last())
     End Sub
 
     <Fact>
