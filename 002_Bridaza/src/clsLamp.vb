@@ -93,7 +93,8 @@ Public Class clsLamp
 
         '外枠
         If mBoaderRatio = 0 Then
-            pe.Graphics.FillEllipse(Brushes.White, 0, 0, size * 2 - 1, size * 2 - 1)
+            ' With no border the whole circle is the lamp.
+            pe.Graphics.FillEllipse(mBrush, 0, 0, size * 2 - 1, size * 2 - 1)
             pe.Graphics.DrawEllipse(mPenBoader, 0, 0, size * 2 - 1, size * 2 - 1)
 
         Else
@@ -125,8 +126,9 @@ Public Class clsLamp
         sf.Alignment = System.Drawing.StringAlignment.Center
         pe.Graphics.DrawString(mCapText, font, mCapColor, rect, sf)
 
-        ' A new Font is made on every paint, so it is released here.
+        ' A new Font and StringFormat are made on every paint, so they are released here.
         font.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Function PixelsToPoints(ByVal Pixels As Single, ByVal fVertical As Boolean) As Single

@@ -825,24 +825,25 @@ Module comModule
             ' MinMax軸の範囲設定項目のテキストボックスからデータを取得する
             If Double.TryParse(txtmin.Text.Trim(), tmpmin) Then
                 ' Y1 uses the thermostat range -999.9 to 999.9 and Y2 the densimeter range 0
-                ' to 100. An entry outside the range is replaced by the default. For example,
+                ' to 100. An entry outside the range is replaced by the default, if one is given
+                ' (an empty default leaves the entry as it is). For example,
                 ' "1200" on Y1 with default "0" becomes 0, and "-5" on Y2 with default "0"
                 ' becomes 0.
                 If Y2flg = False Then
                     ' Thermostat ･･･手入力されるため、不正値の入力を許可しない
                     If tmpmin < -999.9 Then
-                        tmpmin = Double.Parse(minvalue.ToString())   ' 初期値を代入
+                        If Not minvalue.Equals("") Then tmpmin = Double.Parse(minvalue.ToString()) ' 初期値を代入
                     End If
                     If 999.9 < tmpmin Then
-                        tmpmin = Double.Parse(minvalue.ToString())   ' 初期値を代入
+                        If Not minvalue.Equals("") Then tmpmin = Double.Parse(minvalue.ToString()) ' 初期値を代入
                     End If
                 Else
                     ' Densimeter ･･･不正値の入力を許可しない
                     If tmpmin < 0 Then
-                        tmpmin = Double.Parse(minvalue.ToString())   ' 初期値を代入
+                        If Not minvalue.Equals("") Then tmpmin = Double.Parse(minvalue.ToString()) ' 初期値を代入
                     End If
                     If 100 < tmpmin Then
-                        tmpmin = Double.Parse(minvalue.ToString())   ' 初期値を代入
+                        If Not minvalue.Equals("") Then tmpmin = Double.Parse(minvalue.ToString()) ' 初期値を代入
                     End If
                 End If
             Else
@@ -856,18 +857,18 @@ Module comModule
                 If Y2flg = False Then
                     ' Thermostat ･･･手入力されるため、不正値の入力を許可しない
                     If tmpmax < -999.9 Then
-                        tmpmax = Double.Parse(maxvalue.ToString())   ' 初期値を代入
+                        If Not maxvalue.Equals("") Then tmpmax = Double.Parse(maxvalue.ToString()) ' 初期値を代入
                     End If
                     If 999.9 < tmpmax Then
-                        tmpmax = Double.Parse(maxvalue.ToString())   ' 初期値を代入
+                        If Not maxvalue.Equals("") Then tmpmax = Double.Parse(maxvalue.ToString()) ' 初期値を代入
                     End If
                 Else
                     ' Densimeter ･･･不正値の入力を許可しない
                     If tmpmax < 0 Then
-                        tmpmax = Double.Parse(maxvalue.ToString())   ' 初期値を代入
+                        If Not maxvalue.Equals("") Then tmpmax = Double.Parse(maxvalue.ToString()) ' 初期値を代入
                     End If
                     If 100 < tmpmax Then
-                        tmpmax = Double.Parse(maxvalue.ToString())   ' 初期値を代入
+                        If Not maxvalue.Equals("") Then tmpmax = Double.Parse(maxvalue.ToString()) ' 初期値を代入
                     End If
                 End If
             Else

@@ -828,14 +828,20 @@ Partial Public Class frmGraph
             fiMain.Refresh()
             cSize = fiMain.Length
             tSize = 0
-            ' Only the first character of the chosen path is used as the drive letter, so the path
-            ' has to start with one.
-            diMain = New DriveInfo(sfd.FileName.Substring(0, 1))
-            tSize = diMain.TotalFreeSpace
+            ' Only the first character of the chosen path is used as the drive letter. A path
+            ' without one (a network share) has no drive to ask, and the move below reports a lack
+            ' of space itself.
+            Try
+                diMain = New DriveInfo(sfd.FileName.Substring(0, 1))
+                tSize = diMain.TotalFreeSpace
+            Catch ex As ArgumentException
+                tSize = Long.MaxValue
+            End Try
             ' Saving is refused when the file size is equal to or larger than the free space. For
             ' example, a 5,000-byte file with 5,000 bytes free is refused.
             If (cSize >= tSize) Then
                 MessageBox.Show(gErrMesM13, gErrTtl01, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                sfd.Dispose()
                 Exit Sub
             End If
 

@@ -253,12 +253,12 @@ Public Class frmLarge
         ' handler passes them to ScaleReset.
         If (mUnitType = GARVETIA.clsCom.UnitType.Thermostat) Then
             ' 恒温槽
-            mstrKeepMax = chtLarge.ChartAreas("chtArea").AxisY.Maximum
-            mstrKeepMin = chtLarge.ChartAreas("chtArea").AxisY.Minimum
+            mstrKeepMax = IIf(Double.IsNaN(chtLarge.ChartAreas("chtArea").AxisY.Maximum), "", chtLarge.ChartAreas("chtArea").AxisY.Maximum)
+            mstrKeepMin = IIf(Double.IsNaN(chtLarge.ChartAreas("chtArea").AxisY.Minimum), "", chtLarge.ChartAreas("chtArea").AxisY.Minimum)
         Else
             ' 密度計
-            mstrKeepMax = chtLarge.ChartAreas("chtArea").AxisY2.Maximum
-            mstrKeepMin = chtLarge.ChartAreas("chtArea").AxisY2.Minimum
+            mstrKeepMax = IIf(Double.IsNaN(chtLarge.ChartAreas("chtArea").AxisY2.Maximum), "", chtLarge.ChartAreas("chtArea").AxisY2.Maximum)
+            mstrKeepMin = IIf(Double.IsNaN(chtLarge.ChartAreas("chtArea").AxisY2.Minimum), "", chtLarge.ChartAreas("chtArea").AxisY2.Minimum)
         End If
 
         ' CheckedChanged fires only when the state actually changes. If the auto radio is already

@@ -33,6 +33,7 @@ Partial Public Class frmSetIniEx
                 MessageBox.Show(gErrMesM02, gErrTtl03, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ' blnConfirm is still False during load, so this close does not prompt.
                 Me.Close()
+                Exit Sub
             End If
 
             '単位の頭文字チェック
@@ -40,6 +41,7 @@ Partial Public Class frmSetIniEx
                 'エラーメッセージ出力
                 MessageBox.Show(gErrMesM03, gErrTtl03, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.Close()
+                Exit Sub
             End If
 
             'キャプション設定

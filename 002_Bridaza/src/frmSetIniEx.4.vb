@@ -465,7 +465,12 @@ Public Class MaxByteLengthTextBox
         If size >= charCount Then
             Me.SelectedText = text
         Else
-            Me.SelectedText = text.Substring(0, size)
+            ' size counts bytes: the longest head of the text that fits in them is pasted.
+            Dim length As Integer = Math.Min(size, text.Length)
+            Do While enc.GetByteCount(text.Substring(0, length)) > size
+                length -= 1
+            Loop
+            Me.SelectedText = text.Substring(0, length)
         End If
     End Sub
 End Class

@@ -28,6 +28,12 @@ Public Class FeedbackTests
         monitor.btnStart.PerformClick()
         Assert.Contains("1 06 0000 03-01", Units.Log())
         Assert.Equal("Running", monitor.lblStatus.Text)
+        ' A lamp without a border shows its colour over the whole circle.
+        Using lamp As New clsLamp With {.Size = New Size(40, 40)}, picture As New Bitmap(40, 40)
+            lamp.LampOn(Brushes.LightCoral)
+            lamp.DrawToBitmap(picture, New Rectangle(0, 0, 40, 40))
+            Assert.Equal(Color.LightCoral.ToArgb, picture.GetPixel(20, 20).ToArgb)
+        End Using
         Assert.False(monitor.btnStart.Enabled)
         Assert.True(monitor.btnCancel.Enabled)
         Assert.True(PumpUntil(Function() monitor.lblTime.Text.StartsWith("00:00:0")))

@@ -79,6 +79,13 @@ Public Class MonitorTests
         monitor.btnThrScale.PerformClick()
         Assert.Equal(shownMax, monitor.txtThrMaxScale.Text)
         Assert.Equal(Double.Parse(shownMax), axis.Maximum)
+        ' The density scale, still automatic, follows its chart meanwhile.
+        monitor.txtDenMaxScale.Text = ""
+        Assert.True(PumpUntil(Function() monitor.txtDenMaxScale.Text <> ""))
+        ' With no bound kept (an axis not drawn yet) an entry out of range is left as typed.
+        monitor.txtDenMinScale.Text = "-5"
+        ScaleChange(monitor.chtBoth, monitor.txtDenMinScale, "", monitor.txtDenMaxScale, "", True)
+        Assert.Equal("-5", monitor.txtDenMinScale.Text)
 
         ' Auto: the boxes show the range the chart draws again.
         monitor.rdoThrAutoScale.Checked = True
