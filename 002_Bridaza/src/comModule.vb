@@ -826,9 +826,8 @@ Module comModule
             If Double.TryParse(txtmin.Text.Trim(), tmpmin) Then
                 ' Y1 uses the thermostat range -999.9 to 999.9 and Y2 the densimeter range 0
                 ' to 100. An entry outside the range is replaced by the default, if one is given
-                ' (an empty default leaves the entry as it is). For example,
-                ' "1200" on Y1 with default "0" becomes 0, and "-5" on Y2 with default "0"
-                ' becomes 0.
+                ' (an empty default leaves the entry as it is). For example, "1200" on Y1 with
+                ' default "0" becomes 0, and "-5" on Y2 with default "0" becomes 0.
                 If Y2flg = False Then
                     ' Thermostat ･･･手入力されるため、不正値の入力を許可しない
                     If tmpmin < -999.9 Then
