@@ -734,8 +734,8 @@ Public Class frmSetCon
             beforeMaker = CType(gMakerDensiMeter1, MAKER)
             Try
 
-                ' Unit 9 switches to 7 with YAMATAKE. Any other value, 7 included, is tried as 9 with
-                ' OMRON. So a failed 7 retries as 9/OMRON, and a failed 9 retries as 7/YAMATAKE.
+                ' Unit 9 switches to 7 with YAMATAKE. Any other value, 7 included, is tried as 9
+                ' with OMRON. So a failed 7 retries as 9/OMRON, and a failed 9 retries as 7/YAMATAKE.
                 If gUnitDensiMeter1 = 9 Then
                     gUnitDensiMeter1 = 7
                     gMakerDensiMeter1 = MAKER.YAMATAKE
