@@ -387,7 +387,6 @@ Public MustInherit Class clsRS232C
 
     Protected Overloads Sub Write(ByVal Buffer() As Byte)
         Dim retry As Integer = 1
-        Dim transCharCount As Integer = 0
 
         Try
             ' As in the purge methods, a closed port records ERR_OTHER first, and the exception
@@ -447,7 +446,6 @@ Public MustInherit Class clsRS232C
         Dim expectBytes As Integer
         Dim readBytesCount As Integer = 0
         Dim retry As Integer = 1
-        Dim ret As Integer = 0
         expectBytes = ReadBytes
 
         Try
@@ -503,7 +501,6 @@ Public MustInherit Class clsRS232C
     Protected Overloads Function Read(ByRef Buffer As String, ByVal ReadBytes As Integer) As Integer
         Dim readBytesCount As Integer = 0
         Dim retry As Integer = 1
-        Dim ret As Integer
         Dim readBuf() As Byte = Nothing
 
         Try

@@ -1037,11 +1037,6 @@ Public Class Main
     '-----------------------------------------------------------------------
     Public Function GetRT(ByVal UnitNo As Integer, ByVal Model As ThermoModel, ByRef Value As Integer) As ErrorType
 
-        Dim Command() As Byte
-        Dim Func, Element, Rcvdata As String
-        Dim Adress As String = ""
-        Dim Value1 As Double
-
         Try
             While Threading.Interlocked.CompareExchange(Exclusive, 1, 0) <> 0 '排他制御
             End While
@@ -1170,7 +1165,7 @@ Public Class Main
             If ErrType = ErrorType.NONE Then
                 Model = ThermoModel.E5CC
             ElseIf ErrType = ErrorType.PROTOCOL Then
-                If ErrCode = 3 Then
+                If ErrCode = ERR_ABNORMAL_BUFFER Then
                     Model = ThermoModel.E5CN
                     SetError(ErrorType.NONE, 0, "")
                 Else
@@ -1226,57 +1221,57 @@ Public Class Main
     '機能　：読出しコマンド電文を作成するルーチン
     '****************************************************************
     Private Function ReadModbus(ByVal UnitType As UnitType, ByVal UnitNo As Integer, ByVal CmdType As CmdType) As Byte()
-        Dim Func, Adress, Element As String
+        Dim UnitAddr, Adress, Element As String
         Dim Command() As Byte
         Dim Value1 As String
 
-        Func = ""
+        UnitAddr = ""
         Adress = ""
         Element = ""
         Value1 = ""
 
         'ユニット番号
-        Value1 = "00" & Hex(UnitNo).ToString
+        Value1 = "00" & Hex(UnitNo)
         ' The unit number is written as two hex digits and only the low byte is kept, so 17
         ' becomes 11 and 256 becomes 00.
-        Func = Value1.Substring(Value1.Length - 2)
+        UnitAddr = Value1.Substring(Value1.Length - 2)
 
-        Element = "0001"
+        Element = COMMAND_ELEMENT_1
 
         If UnitType = UnitType.THERMOSTAT Then
             Select Case CmdType
                 Case CmdType.GetSv '設定値
-                    Adress = "2103"
+                    Adress = E5CN_ADRESS_SV
                 Case CmdType.GetPv '測定値
-                    Adress = "2000"
+                    Adress = E5CN_ADRESS_PV
                 Case CmdType.GetRev
-                    Adress = "2723"
+                    Adress = E5CN_ADRESS_REVISION
                 Case CmdType.GetP
-                    Adress = "2A00"
+                    Adress = E5CN_ADRESS_P
                 Case CmdType.GetI
-                    Adress = "2A01"
+                    Adress = E5CN_ADRESS_I
                 Case CmdType.GetD
-                    Adress = "2A02"
+                    Adress = E5CN_ADRESS_D
                 Case CmdType.GetPID
-                    Adress = "2A00"
-                    Element = "0003"
+                    Adress = E5CN_ADRESS_P
+                    Element = COMMAND_ELEMENT_3
                 Case CmdType.GetStatus
-                    Adress = "2406"
-                    Element = "0002"
+                    Adress = E5CN_ADRESS_STATUS
+                    Element = COMMAND_ELEMENT_2
                 Case CmdType.GetDispChar
-                    Adress = "3010"
+                    Adress = E5CN_ADRESS_DISPCHAR
             End Select
 
         ElseIf UnitType = UnitType.DENSIMETER Then
             Select Case CmdType
                 Case CmdType.GetSv '設定値
-                    Adress = "238E"
+                    Adress = SDC15_ADRESS_SV_R
                 Case CmdType.GetPv '測定値
-                    Adress = "238D"
+                    Adress = SDC15_ADRESS_PV
             End Select
         End If
 
-        Command = MakeCommand(Func, "03", Adress, Element)
+        Command = MakeCommand(UnitAddr, FUNC_READ, Adress, Element)
 
         Return Command
 
@@ -1289,8 +1284,8 @@ Public Class Main
     Private Function WriteModbus(ByVal UnitType As UnitType, ByVal UnitNo As Integer, _
                                     ByVal CmdType As CmdType, Optional ByVal SetValue As Double = 0, Optional ByVal RTValue As Integer = 0) As Byte()
         Dim Command() As Byte
+        Dim UnitAddr As String = ""
         Dim Func As String = ""
-        Dim Func1 As String = ""
         Dim Adress1 As String = ""
         Dim Element1 As String = ""
         Dim Len1 As String = ""
@@ -1300,177 +1295,176 @@ Public Class Main
         Value1 = ""
         Value2 = ""
 
-        Value1 = "00" & Hex(UnitNo).ToString
-        Func = Value1.Substring(Value1.Length - 2)
+        Value1 = "00" & Hex(UnitNo)
+        UnitAddr = Value1.Substring(Value1.Length - 2)
 
-        Func1 = "10"
+        Func = FUNC_WRITE
 
         If UnitType = UnitType.THERMOSTAT Then
             Select Case CmdType
                 Case CmdType.SetSv
                     'SV設定
-                    Element1 = "0001"
-                    Len1 = "02"
-                    Adress1 = "2103"
+                    Element1 = COMMAND_ELEMENT_1
+                    Len1 = WRITE_BYTE_LENGTHE_01
+                    Adress1 = E5CN_ADRESS_SV
                     ' The set point goes out in tenths as a 16-bit two's complement word. 25.3
                     ' becomes 253, hex 00FD. -1.5 becomes -15, whose hex ends in FFF1. Fix
                     ' truncates toward zero, and anything beyond 16 bits loses its upper digits.
-                    Value1 = "0000" & Hex(Fix(SetValue * 10)).ToString
+                    Value1 = "0000" & Hex(Fix(SetValue * 10))
                     SetValue1 = Value1.Substring(Value1.Length - 4)
 
                 Case CmdType.ProtectOn
                     'ProtectON
-                    Element1 = "0003"
+                    Element1 = COMMAND_ELEMENT_3
                     ' The byte count is 06 because three registers of two bytes each are written.
-                    Len1 = "06"
-                    Adress1 = "2500"
+                    Len1 = WRITE_BYTE_LENGTHE_03
+                    Adress1 = E5CN_ADRESS_PROTECT_1
                     ' Registers 2500, 2501 and 2502 receive 3, 2 and 1 in that order. ProtectOff
                     ' writes 0 to the same three.
-                    Value1 = "0000" & Hex(3).ToString
+                    Value1 = "0000" & Hex(E5CN_PROTECT_ON_3)
                     Value2 = Value1.Substring(Value1.Length - 4)
                     SetValue1 = Value2
-                    Value1 = "0000" & Hex(2).ToString
+                    Value1 = "0000" & Hex(E5CN_PROTECT_ON_2)
                     Value2 = Value1.Substring(Value1.Length - 4)
                     SetValue1 = SetValue1 & Value2
-                    Value1 = "0000" & Hex(1).ToString
+                    Value1 = "0000" & Hex(E5CN_PROTECT_ON_1)
                     Value2 = Value1.Substring(Value1.Length - 4)
                     SetValue1 = SetValue1 & Value2
 
                 Case CmdType.ProtectOff
                     'ProtectOFF
-                    Element1 = "0003"
-                    Len1 = "06"
-                    Adress1 = "2500"
-                    Value1 = "0000" & Hex(0).ToString
+                    Element1 = COMMAND_ELEMENT_3
+                    Len1 = WRITE_BYTE_LENGTHE_03
+                    Adress1 = E5CN_ADRESS_PROTECT_1
+                    Value1 = "0000" & Hex(E5CN_PROTECT_OFF)
                     Value2 = Value1.Substring(Value1.Length - 4)
                     SetValue1 = Value2 & Value2 & Value2
 
                 Case CmdType.ModeOn
                     'ModeON
-                    Func1 = "06"
+                    Func = FUNC_DIRECTIVE
                     Element1 = ""
                     Len1 = ""
-                    Adress1 = "0000"
-                    Value1 = "00" & Hex(8).ToString
+                    Adress1 = E5CN_ADRESS_DUMMY
+                    Value1 = "00" & Hex(E5CN_PROTECT_MODE_ON)
                     SetValue1 = Value1.Substring(Value1.Length - 2) & "00"
 
                 Case CmdType.ModeOff
                     'ModeOFF
-                    Func1 = "06"
+                    Func = FUNC_DIRECTIVE
                     Element1 = ""
                     Len1 = ""
-                    Adress1 = "0000"
-                    Value1 = "00" & Hex(6).ToString
+                    Adress1 = E5CN_ADRESS_DUMMY
+                    Value1 = "00" & Hex(E5CN_PROTECT_MODE_OFF)
                     SetValue1 = Value1.Substring(Value1.Length - 2) & "00"
 
                 Case CmdType.Run100AT
                     'AT実行
-                    Func1 = "06"
+                    Func = FUNC_DIRECTIVE
                     Element1 = ""
                     Len1 = ""
-                    Adress1 = "0000"
-                    Value1 = "00" & Hex(3).ToString
+                    Adress1 = E5CN_ADRESS_DUMMY
+                    Value1 = "00" & Hex(E5CN_COMMAND_AT)
                     SetValue1 = Value1.Substring(Value1.Length - 2)
-                    Value1 = "00" & Hex(1).ToString
+                    Value1 = "00" & Hex(E5CN_COMMAND_100AT)
                     SetValue1 = SetValue1 & Value1.Substring(Value1.Length - 2)
 
                 Case CmdType.StopAT
                     'AT停止
-                    Func1 = "06"
+                    Func = FUNC_DIRECTIVE
                     Element1 = ""
                     Len1 = ""
-                    Adress1 = "0000"
-                    Value1 = "00" & Hex(3).ToString
+                    Adress1 = E5CN_ADRESS_DUMMY
+                    Value1 = "00" & Hex(E5CN_COMMAND_AT)
                     SetValue1 = Value1.Substring(Value1.Length - 2)
-                    Value1 = "00" & Hex(0).ToString
+                    Value1 = "00" & Hex(E5CN_COMMAND_STOPAT)
                     SetValue1 = SetValue1 & Value1.Substring(Value1.Length - 2)
 
                 Case CmdType.SetRev
                     '補正係数
-                    Element1 = "0001"
-                    Len1 = "02"
-                    Adress1 = "2723"
+                    Element1 = COMMAND_ELEMENT_1
+                    Len1 = WRITE_BYTE_LENGTHE_01
+                    Adress1 = E5CN_ADRESS_REVISION
                     ' No scaling here. SetRev already multiplies by 10 before calling, so 1.5
                     ' arrives as 15 and is sent as 000F.
-                    Value1 = "0000" & Hex(Fix(SetValue)).ToString
+                    Value1 = "0000" & Hex(Fix(SetValue))
                     SetValue1 = Value1.Substring(Value1.Length - 4)
 
                 Case CmdType.SetP
                     'Pデータ設定
-                    Element1 = "0001"
-                    Len1 = "02"
-                    Adress1 = "2A00"
-                    Value1 = "0000" & Hex(Fix(SetValue * 10)).ToString
+                    Element1 = COMMAND_ELEMENT_1
+                    Len1 = WRITE_BYTE_LENGTHE_01
+                    Adress1 = E5CN_ADRESS_P
+                    Value1 = "0000" & Hex(Fix(SetValue * 10))
                     SetValue1 = Value1.Substring(Value1.Length - 4)
 
                 Case CmdType.SetI
                     'Iデータ設定
-                    Element1 = "0001"
-                    Len1 = "02"
-                    Adress1 = "2A01"
+                    Element1 = COMMAND_ELEMENT_1
+                    Len1 = WRITE_BYTE_LENGTHE_01
+                    Adress1 = E5CN_ADRESS_I
                     If RTValue = 0 Then
-                        Value1 = "0000" & Hex(Fix(SetValue)).ToString
+                        Value1 = "0000" & Hex(Fix(SetValue))
                     Else
-                        Value1 = "0000" & Hex(Fix(SetValue * 10)).ToString
+                        Value1 = "0000" & Hex(Fix(SetValue * 10))
                     End If
                     SetValue1 = Value1.Substring(Value1.Length - 4)
 
                 Case CmdType.SetD
                     'Dデータ設定
-                    Element1 = "0001"
-                    Len1 = "02"
-                    Adress1 = "2A02"
+                    Element1 = COMMAND_ELEMENT_1
+                    Len1 = WRITE_BYTE_LENGTHE_01
+                    Adress1 = E5CN_ADRESS_D
                     ' RTValue 0 sends a whole number, otherwise tenths. D of 12.3 with RTValue 1
                     ' becomes 123, hex 007B.
                     If RTValue = 0 Then
-                        Value1 = "0000" & Hex(Fix(SetValue)).ToString
+                        Value1 = "0000" & Hex(Fix(SetValue))
                     Else
-                        Value1 = "0000" & Hex(Fix(SetValue * 10)).ToString
+                        Value1 = "0000" & Hex(Fix(SetValue * 10))
                     End If
                     SetValue1 = Value1.Substring(Value1.Length - 4)
 
                 Case CmdType.SetPID
                     'PIDデータ設定
-                    Element1 = "0003"
-                    Len1 = "06"
-                    Adress1 = "2A00"
-                    Element1 = "0003"
+                    Element1 = COMMAND_ELEMENT_3
+                    Len1 = WRITE_BYTE_LENGTHE_03
+                    Adress1 = E5CN_ADRESS_P
 
                 Case CmdType.SetCoolingFactor
-                    Element1 = "0001"
-                    Len1 = "02"
-                    Adress1 = "2700"
-                    Value1 = "0000" & Hex(Fix(SetValue)).ToString
+                    Element1 = COMMAND_ELEMENT_1
+                    Len1 = WRITE_BYTE_LENGTHE_01
+                    Adress1 = E5CN_ADRESS_COOLING_FACTOR
+                    Value1 = "0000" & Hex(Fix(SetValue))
                     SetValue1 = Value1.Substring(Value1.Length - 4)
             End Select
 
         ElseIf UnitType = UnitType.DENSIMETER Then
             ' The density meter always writes a single register with function 10, so count and
             ' byte count are fixed for every command.
-            Element1 = "0001"
-            Len1 = "02"
+            Element1 = COMMAND_ELEMENT_1
+            Len1 = WRITE_BYTE_LENGTHE_01
             Select Case CmdType
                 Case CmdType.SetSv
                     'SV設定
-                    Adress1 = "638E"
-                    Value1 = "0000" & Hex(Fix(SetValue * 10)).ToString
+                    Adress1 = SDC15_ADRESS_SV_W
+                    Value1 = "0000" & Hex(Fix(SetValue * 10))
                     SetValue1 = Value1.Substring(Value1.Length - 4)
 
                 Case CmdType.ProtectOn
                     'ProtectON
-                    Adress1 = "1389"
-                    Value1 = "0000" & Hex(3).ToString
+                    Adress1 = SDC15_ADRESS_PROTECT
+                    Value1 = "0000" & Hex(SDC15_PROTECT_ON)
                     SetValue1 = Value1.Substring(Value1.Length - 4)
 
                 Case CmdType.ProtectOff
                     'ProtectOFF
-                    Adress1 = "1389"
-                    Value1 = "0000" & Hex(0).ToString
+                    Adress1 = SDC15_ADRESS_PROTECT
+                    Value1 = "0000" & Hex(SDC15_PROTECT_OFF)
                     SetValue1 = Value1.Substring(Value1.Length - 4)
             End Select
         End If
 
-        Command = MakeCommand(Func, Func1, Adress1, Element1, Len1, SetValue1)
+        Command = MakeCommand(UnitAddr, Func, Adress1, Element1, Len1, SetValue1)
 
         Return Command
 
@@ -1481,8 +1475,8 @@ Public Class Main
     Private Function WriteModbus(ByVal UnitNo As Integer, _
                 ByVal CmdType As CmdType, ByVal SetValue() As Double) As Byte()
         Dim Command() As Byte
+        Dim UnitAddr As String = ""
         Dim Func As String = ""
-        Dim Func1 As String = ""
         Dim Adress1 As String = ""
         Dim Element1 As String = ""
         Dim Len1 As String = ""
@@ -1492,33 +1486,33 @@ Public Class Main
         Value1 = ""
         Value2 = ""
 
-        Value1 = "00" & Hex(UnitNo).ToString
-        Func = Value1.Substring(Value1.Length - 2)
+        Value1 = "00" & Hex(UnitNo)
+        UnitAddr = Value1.Substring(Value1.Length - 2)
 
-        Func1 = "10"
+        Func = FUNC_WRITE
 
         Select Case CmdType
             Case CmdType.SetPID
                 'PIDデータ設定
-                Element1 = "0003"
-                Len1 = "06"
-                Adress1 = "2A00"
+                Element1 = COMMAND_ELEMENT_3
+                Len1 = WRITE_BYTE_LENGTHE_03
+                Adress1 = E5CN_ADRESS_P
                 ' SetValue needs at least three elements. Hex turns a Double into a whole number
                 ' by rounding, so entries that SetPID did not pass through Fix are rounded rather
                 ' than truncated.
-                Value1 = "0000" & Hex(SetValue(0)).ToString
+                Value1 = "0000" & Hex(SetValue(0))
                 Value2 = Value1.Substring(Value1.Length - 4)
                 SetValue1 = Value2
-                Value1 = "0000" & Hex(SetValue(1)).ToString
+                Value1 = "0000" & Hex(SetValue(1))
                 Value2 = Value1.Substring(Value1.Length - 4)
                 SetValue1 = SetValue1 & Value2
-                Value1 = "0000" & Hex(SetValue(2)).ToString
+                Value1 = "0000" & Hex(SetValue(2))
                 Value2 = Value1.Substring(Value1.Length - 4)
                 SetValue1 = SetValue1 & Value2
 
         End Select
 
-        Command = MakeCommand(Func, Func1, Adress1, Element1, Len1, SetValue1)
+        Command = MakeCommand(UnitAddr, Func, Adress1, Element1, Len1, SetValue1)
 
         Return Command
 
@@ -1540,7 +1534,6 @@ Public Class Main
         ' so the value follows the register address directly. Example: unit 1, thermostat GetPv
         ' gives 01 03 2000 0001 plus two CRC bytes, 8 bytes in all.
         command = unitno & func & adress & elem & len & setvalue
-        ReDim send(((command.Length / 2) - 1))
         send = AddCrc(HexStringToByteArray(command))
 
         Return send
@@ -1583,52 +1576,52 @@ Public Class Main
         Dim getlen As Integer = 0
         Dim readstring As String
         Dim Length As Integer
-        Dim ch As String
-        Dim datalen1, datalen2 As Integer
+        Dim errFunc As String
+        Dim errLength, replyLength As Integer
         Dim buf(-1) As Byte
 
         Length = 0
-        datalen1 = 0
-        datalen2 = 0
+        errLength = 0
+        replyLength = 0
         readstring = ""
-        ch = ""
+        errFunc = ""
 
         Dim sw As New System.Diagnostics.Stopwatch
 
         Select Case CmdType
             ' Expected reply sizes in bytes: a one-register read is address, function, byte count,
             ' two data bytes and two CRC bytes, 7 in all. Three registers make 11 and two make 9.
-            ' Writes with 06 or 10 are echoed in 8 bytes. datalen1 is the exception reply's length
-            ' (address, function, code and CRC: 5 bytes), used when byte 1 equals ch.
+            ' Writes with 06 or 10 are echoed in 8 bytes. errLength is the exception reply's length
+            ' (address, function, code and CRC: 5 bytes), used when byte 1 equals errFunc.
             Case CmdType.GetPv, CmdType.GetSv, CmdType.GetRev, CmdType.GetP, CmdType.GetI, _
                   CmdType.GetD, CmdType.GetRT, CmdType.GetDispChar
-                ch = "83"
-                datalen2 = 7
-                datalen1 = 5
+                errFunc = FUNC_READ_ERR
+                replyLength = 7
+                errLength = 5
 
             Case CmdType.GetPID
-                ch = "83"
-                datalen2 = 11
-                datalen1 = 5
+                errFunc = FUNC_READ_ERR
+                replyLength = 11
+                errLength = 5
 
             Case CmdType.GetStatus
-                ch = "83"
-                datalen2 = 9
-                datalen1 = 5
+                errFunc = FUNC_READ_ERR
+                replyLength = 9
+                errLength = 5
 
             Case CmdType.ModeOff, _
             CmdType.ModeOn, _
             CmdType.Run100AT, _
             CmdType.StopAT
 
-                ch = "86"
-                datalen2 = 8
-                datalen1 = 5
+                errFunc = FUNC_DIRECTIVE_ERR
+                replyLength = 8
+                errLength = 5
 
             Case Else
-                ch = "90"
-                datalen2 = 8
-                datalen1 = 5
+                errFunc = FUNC_WRITE_ERR
+                replyLength = 8
+                errLength = 5
 
         End Select
         ' The timeout runs from the start of this call, not from the last byte received, so
@@ -1654,10 +1647,10 @@ Public Class Main
 
                     If buf.Length >= 4 Then
                         readstring = ByteArrayToHexString(buf)
-                        If ch.Equals(readstring.Substring(2, 2).ToString) Then  'データチェック1
-                            Length = datalen1
+                        If errFunc.Equals(readstring.Substring(2, 2)) Then  'データチェック1
+                            Length = errLength
                         Else
-                            Length = datalen2
+                            Length = replyLength
                         End If
                     End If
                 Else
@@ -1716,7 +1709,7 @@ Public Class Main
         ' An empty reply means every attempt timed out. It is reported as APPLICATION 9000, the
         ' same as a CRC mismatch.
         If Result.Equals("") Then
-            SetError(ErrorType.APPLICATION, 9000, "")
+            SetError(ErrorType.APPLICATION, ERR_TIMEOUT, "")
             Exit Sub
         End If
 
@@ -1744,20 +1737,20 @@ Public Class Main
                 ' Byte 1 of the reply is the function code. A device answering with an exception
                 ' sets its high bit, giving 83 for a 03 read, 90 for a 10 write and 86 for a 06
                 ' write. The exception code follows in byte 2.
-                If Result.Substring(2, 2).Equals("83") Then
+                If Result.Substring(2, 2).Equals(FUNC_READ_ERR) Then
                     isprotocolerror = True
                 End If
             Case CmdType.SetSv, _
                 CmdType.ProtectOff, CmdType.ProtectOn, CmdType.SetRev, CmdType.SetP, _
                 CmdType.SetI, CmdType.SetD, CmdType.SetPID, CmdType.SetCoolingFactor
-                If Result.Substring(2, 2).Equals("90") Then
+                If Result.Substring(2, 2).Equals(FUNC_WRITE_ERR) Then
                     isprotocolerror = True
                 End If
             Case CmdType.ModeOff, _
                 CmdType.ModeOn, _
                 CmdType.Run100AT, _
                 CmdType.StopAT
-                If Result.Substring(2, 2).Equals("86") Then
+                If Result.Substring(2, 2).Equals(FUNC_DIRECTIVE_ERR) Then
                     isprotocolerror = True
                 End If
         End Select
@@ -1767,13 +1760,13 @@ Public Class Main
             Dim errcode As String = Result.Substring(4, 2)
             Select Case errcode
                 Case "01"
-                    SetError(ErrorType.PROTOCOL, 1, "")
+                    SetError(ErrorType.PROTOCOL, ERR_NOT_FOUND_FUNC, "")
                 Case "02"
-                    SetError(ErrorType.PROTOCOL, 2, "")
+                    SetError(ErrorType.PROTOCOL, ERR_OUT_OF_ADRESS, "")
                 Case "03"
-                    SetError(ErrorType.PROTOCOL, 3, "")
+                    SetError(ErrorType.PROTOCOL, ERR_ABNORMAL_BUFFER, "")
                 Case "04"
-                    SetError(ErrorType.PROTOCOL, 4, "")
+                    SetError(ErrorType.PROTOCOL, ERR_NON_OPERATION, "")
             End Select
             Exit Sub
         End If
@@ -1785,7 +1778,7 @@ Public Class Main
                 ' A leading F marks a negative 16-bit value, which is recovered by subtracting
                 ' 65536. Example: FF9C is 65436, minus 65536 gives -100, shown as -10.0.
                 If Result.Substring(6, 1).Equals("F") Then
-                    getvalue = Format(((CLng("&H" & Result.Substring(6, 4))) - (CLng("&HFFFF") + 1)) / 10, "##0.0")
+                    getvalue = Format(((CLng("&H" & Result.Substring(6, 4))) - &H10000) / 10, "##0.0")
                 Else
                     ' Example: 00FD is 253, divided by 10 gives 25.3. Format rounds to one decimal
                     ' and the string is converted back into the Double.
@@ -1798,7 +1791,7 @@ Public Class Main
                 If (CmdType = CmdType.GetRev) Or (CmdType = CmdType.GetRT) Then
                     '整数
                     If Result.Substring(6, 1).Equals("F") Then
-                        getvalue = Format((CLng("&H" & Result.Substring(6, 4))) - (CLng("&HFFFF") + 1), "###0")
+                        getvalue = Format((CLng("&H" & Result.Substring(6, 4))) - &H10000, "###0")
                     Else
                         getvalue = Format((CLng("&H" & Result.Substring(6, 4))), "###0")
                     End If
@@ -1806,7 +1799,7 @@ Public Class Main
                     If RTValue = 0 Then
                         '整数
                         If Result.Substring(6, 1).Equals("F") Then
-                            getvalue = Format((CLng("&H" & Result.Substring(6, 4))) - (CLng("&HFFFF") + 1), "###0")
+                            getvalue = Format((CLng("&H" & Result.Substring(6, 4))) - &H10000, "###0")
                         Else
                             getvalue = Format((CLng("&H" & Result.Substring(6, 4))), "###0")
                         End If
@@ -1814,7 +1807,7 @@ Public Class Main
 
                         '少数あり
                         If Result.Substring(6, 1).Equals("F") Then
-                            getvalue = Format(((CLng("&H" & Result.Substring(6, 4))) - (CLng("&HFFFF") + 1)) / 10, "##0.0")
+                            getvalue = Format(((CLng("&H" & Result.Substring(6, 4))) - &H10000) / 10, "##0.0")
                         Else
                             getvalue = Format((CLng("&H" & Result.Substring(6, 4))) / 10, "##0.0")
                         End If
@@ -1830,7 +1823,7 @@ Public Class Main
                 getvalue = getvalue Or Format(CLng("&H" & Result.Substring(6, 4)), "###0")
             Case CmdType.GetDispChar 'E5CC用トロとイ読み出し
                 If Result.Substring(6, 1).Equals("F") Then
-                    getvalue = Format(((CLng("&H" & Result.Substring(6, 4))) - (CLng("&HFFFF") + 1)), "###0")
+                    getvalue = Format(((CLng("&H" & Result.Substring(6, 4))) - &H10000), "###0")
                 Else
                     getvalue = Format((CLng("&H" & Result.Substring(6, 4))), "###0")
                 End If
@@ -1845,11 +1838,11 @@ Public Class Main
         Dim isprotocolerror As Boolean = False
         Dim i As Integer
         Dim b() As Byte
-        Dim ss As Integer
+        Dim divisor As Integer
 
 
         If Result.Equals("") Then
-            SetError(ErrorType.APPLICATION, 9000, "")
+            SetError(ErrorType.APPLICATION, ERR_TIMEOUT, "")
             Exit Sub
         End If
 
@@ -1868,7 +1861,7 @@ Public Class Main
 
         Select Case CmdType
             Case CmdType.GetPID
-                If Result.Substring(2, 2).Equals("83") Then
+                If Result.Substring(2, 2).Equals(FUNC_READ_ERR) Then
                     isprotocolerror = True
                 End If
         End Select
@@ -1876,13 +1869,13 @@ Public Class Main
             Dim errcode As String = Result.Substring(4, 2)
             Select Case errcode
                 Case "01"
-                    SetError(ErrorType.PROTOCOL, 1, "")
+                    SetError(ErrorType.PROTOCOL, ERR_NOT_FOUND_FUNC, "")
                 Case "02"
-                    SetError(ErrorType.PROTOCOL, 2, "")
+                    SetError(ErrorType.PROTOCOL, ERR_OUT_OF_ADRESS, "")
                 Case "03"
-                    SetError(ErrorType.PROTOCOL, 3, "")
+                    SetError(ErrorType.PROTOCOL, ERR_ABNORMAL_BUFFER, "")
                 Case "04"
-                    SetError(ErrorType.PROTOCOL, 4, "")
+                    SetError(ErrorType.PROTOCOL, ERR_NON_OPERATION, "")
             End Select
             Exit Sub
         End If
@@ -1892,14 +1885,14 @@ Public Class Main
 
                 For i = 0 To 2
                     If i = 0 Then
-                        ss = 10
+                        divisor = 10
                     Else
-                        ss = 1
+                        divisor = 1
                     End If
                     If Result.Substring(i * 4 + 6, 1).Equals("F") Then
-                        GetValue(i) = Format((((CLng("&H" & Result.Substring(i * 4 + 6, 4))) - (CLng("&HFFFF") + 1))) / ss, "###0.0")
+                        GetValue(i) = Format((((CLng("&H" & Result.Substring(i * 4 + 6, 4))) - &H10000)) / divisor, "###0.0")
                     Else
-                        GetValue(i) = Format(((CLng("&H" & Result.Substring(i * 4 + 6, 4)))) / ss, "###0.0")
+                        GetValue(i) = Format(((CLng("&H" & Result.Substring(i * 4 + 6, 4)))) / divisor, "###0.0")
                     End If
                 Next
         End Select
@@ -1910,7 +1903,7 @@ Public Class Main
     Private Function PrvGetRT(ByVal UnitNo As Integer, ByVal Model As ThermoModel, ByRef Value As Integer) As ErrorType
 
         Dim Command() As Byte
-        Dim Func, Element, Rcvdata As String
+        Dim UnitAddr, Element, Rcvdata As String
         Dim Adress As String = ""
         Dim Value1 As String
         Dim ret As Double
@@ -1924,20 +1917,20 @@ Public Class Main
         Try
             SetError(ErrorType.NONE, 0, "")
             'ユニット番号
-            Value1 = "00" & Hex(UnitNo).ToString
-            Func = Value1.Substring(Value1.Length - 2)
+            Value1 = "00" & Hex(UnitNo)
+            UnitAddr = Value1.Substring(Value1.Length - 2)
 
-            Element = "0001"
+            Element = COMMAND_ELEMENT_1
 
             ' The decimal-point position is at 3322 on E5CN and at 3309 on every other model, E5CC
             ' included.
             If Model = ThermoModel.E5CN Then
-                Adress = "3322"
+                Adress = E5CN_ADRESS_RT
             Else
-                Adress = "3309"
+                Adress = E5CC_ADRESS_RT
             End If
 
-            Command = MakeCommand(Func, "03", Adress, Element)
+            Command = MakeCommand(UnitAddr, FUNC_READ, Adress, Element)
             ExecCommand(CmdType.GetRT, Command, Rcvdata)
             ProcResult(UnitType.THERMOSTAT, CmdType.GetRT, Rcvdata, ret)
             Value = Fix(ret)
@@ -1984,9 +1977,8 @@ Public Class Main
         ' Buffer must be an even-length hex string; "" gives an empty array. The / divisions
         ' produce Doubles that convert back exactly when the length is even.
         Dim bytBuffer(Buffer.Length / 2 - 1) As Byte
-        Dim lngBufferPos As Integer = 0
 
-        For i As Integer = lngBufferPos To Buffer.Length Step 2
+        For i As Integer = 0 To Buffer.Length Step 2
             If i >= Buffer.Length Then Exit For
             bytBuffer(i / 2) = Convert.ToByte(Buffer.Substring(i, 2), 16)
         Next
@@ -1996,7 +1988,7 @@ Public Class Main
 
     '****************************************************************
     Private Function ByteArrayToHexString(ByVal bytes() As Byte) As String
-        Dim strHex As Object = ""
+        Dim strHex As String = ""
 
         For Each b As Byte In bytes
             ' Upper-case X2 matters. Reply checks compare against literals such as "83" and "F"
