@@ -766,7 +766,7 @@ Module comModule
 
     ''' <summary>
     ''' These numbers are the maker settings read into gMakerDensiMeter1/2. The unit wrappers
-    ''' test the literal 1, which is OMRON here.
+    ''' test for OMRON.
     ''' </summary>
     Public Enum MAKER
         YAMATAKE = 0
@@ -1065,7 +1065,7 @@ Module comModule
             .Position = 0
             ' Size is in X-axis units, so with Interval 1 the default 10 shows ten units at a
             ' time, starting at position 0. The chart must already have an area.
-            .Size = CDbl(size)
+            .Size = size
             .Zoomable = True
         End With
         ' ChartArea へのズーム設定の反映
@@ -1181,10 +1181,10 @@ Module comModule
         Try
             ret = TkhMain.Open()
 
-            ' Zero means success. A SYSTEM error uses the library's own description.
+            ' NONE means success. A SYSTEM error uses the library's own description.
             ' Every other failure is translated by GetCommErrMessage from TkhMain.ErrType and
             ' ErrCode, not from ret.
-            If ret <> 0 Then
+            If ret <> GARVETIA.clsCom.ErrorType.NONE Then
                 Select Case ret
                     Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
@@ -1210,7 +1210,7 @@ Module comModule
         Try
             ret = TkhMain.Close()
 
-            If ret <> 0 Then
+            If ret <> GARVETIA.clsCom.ErrorType.NONE Then
                 Select Case ret
                     Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
@@ -1239,23 +1239,23 @@ Module comModule
         Try
             Dim tmpUnitType As GARVETIA.clsCom.UnitType = UnitType
 
-            ' If the unit number matches a densimeter slot whose maker setting is 1
-            ' (MAKER.OMRON), the request is sent as a Thermostat unit instead of a Densimeter.
+            ' If the unit number matches a densimeter slot whose maker setting is MAKER.OMRON,
+            ' the request is sent as a Thermostat unit instead of a Densimeter.
             ' Only the unit number is compared, so a match on either slot is enough. A
             ' densimeter with any other maker value keeps its type. The same mapping appears
             ' in GetSv, SetSv, ProtectOn and ProtectOff, and all five must be changed
             ' together.
-            If UnitType = GARVETIA.clsCom.UnitType.Densimeter Then
-                If (UnitNo = gUnitDensiMeter1 AndAlso gMakerDensiMeter1 = 1) OrElse _
-                 (UnitNo = gUnitDensiMeter2 AndAlso gMakerDensiMeter2 = 1) Then
-                    tmpUnitType = GARVETIA.clsCom.UnitType.Thermostat
+            If UnitType = GARVETIA.clsCom.UnitType.DENSIMETER Then
+                If (UnitNo = gUnitDensiMeter1 AndAlso gMakerDensiMeter1 = MAKER.OMRON) OrElse _
+                 (UnitNo = gUnitDensiMeter2 AndAlso gMakerDensiMeter2 = MAKER.OMRON) Then
+                    tmpUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT
                 End If
             End If
 
             ' Value is passed ByRef for the library to fill.
             ret = TkhMain.GetPv(tmpUnitType, UnitNo, Value)
 
-            If ret <> 0 Then
+            If ret <> GARVETIA.clsCom.ErrorType.NONE Then
                 Select Case ret
                     Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
@@ -1284,15 +1284,15 @@ Module comModule
 
             ' Same densimeter-to-thermostat mapping as in GetPv; keep the five copies
             ' identical.
-            If UnitType = GARVETIA.clsCom.UnitType.Densimeter Then
-                If (UnitNo = gUnitDensiMeter1 AndAlso gMakerDensiMeter1 = 1) OrElse _
-                 (UnitNo = gUnitDensiMeter2 AndAlso gMakerDensiMeter2 = 1) Then
-                    tmpUnitType = GARVETIA.clsCom.UnitType.Thermostat
+            If UnitType = GARVETIA.clsCom.UnitType.DENSIMETER Then
+                If (UnitNo = gUnitDensiMeter1 AndAlso gMakerDensiMeter1 = MAKER.OMRON) OrElse _
+                 (UnitNo = gUnitDensiMeter2 AndAlso gMakerDensiMeter2 = MAKER.OMRON) Then
+                    tmpUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT
                 End If
             End If
 
             ret = TkhMain.GetSv(tmpUnitType, UnitNo, Value)
-            If ret <> 0 Then
+            If ret <> GARVETIA.clsCom.ErrorType.NONE Then
                 Select Case ret
                     Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
@@ -1321,16 +1321,16 @@ Module comModule
 
             ' Same densimeter-to-thermostat mapping as in GetPv; keep the five copies
             ' identical.
-            If UnitType = GARVETIA.clsCom.UnitType.Densimeter Then
-                If (UnitNo = gUnitDensiMeter1 AndAlso gMakerDensiMeter1 = 1) OrElse _
-                 (UnitNo = gUnitDensiMeter2 AndAlso gMakerDensiMeter2 = 1) Then
-                    tmpUnitType = GARVETIA.clsCom.UnitType.Thermostat
+            If UnitType = GARVETIA.clsCom.UnitType.DENSIMETER Then
+                If (UnitNo = gUnitDensiMeter1 AndAlso gMakerDensiMeter1 = MAKER.OMRON) OrElse _
+                 (UnitNo = gUnitDensiMeter2 AndAlso gMakerDensiMeter2 = MAKER.OMRON) Then
+                    tmpUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT
                 End If
             End If
 
             ret = TkhMain.SetSv(tmpUnitType, UnitNo, Value)
 
-            If ret <> 0 Then
+            If ret <> GARVETIA.clsCom.ErrorType.NONE Then
                 Select Case ret
                     Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
@@ -1358,16 +1358,16 @@ Module comModule
 
             ' Same densimeter-to-thermostat mapping as in GetPv; keep the five copies
             ' identical.
-            If UnitType = GARVETIA.clsCom.UnitType.Densimeter Then
-                If (UnitNo = gUnitDensiMeter1 AndAlso gMakerDensiMeter1 = 1) OrElse _
-                 (UnitNo = gUnitDensiMeter2 AndAlso gMakerDensiMeter2 = 1) Then
-                    tmpUnitType = GARVETIA.clsCom.UnitType.Thermostat
+            If UnitType = GARVETIA.clsCom.UnitType.DENSIMETER Then
+                If (UnitNo = gUnitDensiMeter1 AndAlso gMakerDensiMeter1 = MAKER.OMRON) OrElse _
+                 (UnitNo = gUnitDensiMeter2 AndAlso gMakerDensiMeter2 = MAKER.OMRON) Then
+                    tmpUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT
                 End If
             End If
 
             ret = TkhMain.ProtectOn(tmpUnitType, UnitNo)
 
-            If ret <> 0 Then
+            If ret <> GARVETIA.clsCom.ErrorType.NONE Then
                 Select Case ret
                     Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)
@@ -1393,16 +1393,16 @@ Module comModule
 
             ' Same densimeter-to-thermostat mapping as in GetPv; keep the five copies
             ' identical.
-            If UnitType = GARVETIA.clsCom.UnitType.Densimeter Then
-                If (UnitNo = gUnitDensiMeter1 AndAlso gMakerDensiMeter1 = 1) OrElse _
-                 (UnitNo = gUnitDensiMeter2 AndAlso gMakerDensiMeter2 = 1) Then
-                    tmpUnitType = GARVETIA.clsCom.UnitType.Thermostat
+            If UnitType = GARVETIA.clsCom.UnitType.DENSIMETER Then
+                If (UnitNo = gUnitDensiMeter1 AndAlso gMakerDensiMeter1 = MAKER.OMRON) OrElse _
+                 (UnitNo = gUnitDensiMeter2 AndAlso gMakerDensiMeter2 = MAKER.OMRON) Then
+                    tmpUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT
                 End If
             End If
 
             ret = TkhMain.ProtectOff(tmpUnitType, UnitNo)
 
-            If ret <> 0 Then
+            If ret <> GARVETIA.clsCom.ErrorType.NONE Then
                 Select Case ret
                     Case GARVETIA.clsCom.ErrorType.SYSTEM
                         Throw New Exception(TkhMain.ErrDescription)

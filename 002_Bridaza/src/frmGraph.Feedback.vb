@@ -9,11 +9,11 @@ Partial Public Class frmGraph
     '-------------------------------------------------
     Private Sub btnRevWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRevWrite.Click
         Dim mRTN As GARVETIA.clsCom.ErrorType
-        Dim intValue As Double
+        Dim dblValue As Double
         Dim strMessage As String
 
-        intValue = numRevision.Value
-        mRTN = TkhMain.SetRev(gFeedBackUnit, gFeedBackModel, intValue)
+        dblValue = numRevision.Value
+        mRTN = TkhMain.SetRev(gFeedBackUnit, gFeedBackModel, dblValue)
         ' Communication errors use the library's own description. Other errors are turned into
         ' text from the error code.
         If mRTN <> GARVETIA.clsCom.ErrorType.NONE Then
@@ -29,7 +29,6 @@ Partial Public Class frmGraph
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Dim mRTN As GARVETIA.clsCom.ErrorType
         Dim strMessage As String
-        Dim dblResult(3) As Double
 
         mRTN = TkhMain.StopAT(gFeedBackUnit)
         If mRTN = GARVETIA.clsCom.ErrorType.NONE Then
@@ -275,7 +274,7 @@ Partial Public Class frmGraph
         mRTN = TkhMain.GetThermoModel(gFeedBackUnit, enumModel)
         If mRTN = GARVETIA.clsCom.ErrorType.NONE Then
             ' The model must be stored before GetRT, which takes it as an argument.
-            gFeedBackModel = CInt(enumModel)
+            gFeedBackModel = enumModel
             mRTN = TkhMain.GetRT(gFeedBackUnit, gFeedBackModel, intRT)
             If mRTN = GARVETIA.clsCom.ErrorType.NONE Then
                 mRT = intRT
@@ -309,10 +308,10 @@ Partial Public Class frmGraph
         numRevision.DecimalPlaces = 1
         numRevision.Increment = 0.1
 
-        ' Model 0 keeps channel 1 whole-numbered up to 3999, and only channel 2 follows mRT. Other
+        ' E5CN keeps channel 1 whole-numbered up to 3999, and only channel 2 follows mRT. Other
         ' models switch channels 1 and 2 together: 0-9999 whole when mRT is 0, otherwise
         ' 0.0-999.9.
-        If gFeedBackModel = 0 Then
+        If gFeedBackModel = GARVETIA.clsCom.ThermoModel.E5CN Then
             mResultMin(0) = 0.1 : mResultMax(0) = 999.9 : mbPoint(0) = True
             mResultMin(1) = 0 : mResultMax(1) = 3999 : mbPoint(1) = False
             If mRT = 0 Then

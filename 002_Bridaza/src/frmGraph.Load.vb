@@ -2,7 +2,6 @@ Option Strict On
 Option Explicit On
 Imports System.IO.Ports
 Imports System.Threading
-Imports GARVETIA.clsFile
 Imports System.Windows.Forms.DataVisualization.Charting
 Imports System.Data.Common
 Imports System.Data.OleDb

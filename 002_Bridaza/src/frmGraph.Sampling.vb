@@ -844,7 +844,7 @@ CheckDone:
 
             ' A System error carries its own text in ErrDescription. Other error types are turned
             ' into a message from the error code.
-            If RtnEC = clsCom.ErrorType.System Then
+            If RtnEC = clsCom.ErrorType.SYSTEM Then
                 Ret = TkhMain.ErrDescription
             Else
                 Ret = GetCommErrMessage(RtnEC, TkhMain.ErrCode)
@@ -868,7 +868,7 @@ CheckDone:
             ' range throws ArgumentOutOfRangeException here.
             numRevision.Value = dblRev
         Else
-            If RtnEC = clsCom.ErrorType.System Then
+            If RtnEC = clsCom.ErrorType.SYSTEM Then
                 Ret = TkhMain.ErrDescription
             Else
                 Ret = GetCommErrMessage(RtnEC, TkhMain.ErrCode)

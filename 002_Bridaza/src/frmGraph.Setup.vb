@@ -382,23 +382,23 @@ Partial Public Class frmGraph
         rdoDenAutoScale.Checked = True                  ' オートスケールラジオボタン 初期値
 
         ' TextBox(txtThrMaxScale,      txtThrMinScale,      txtDenMaxScale, txtDenMinScale) 初期値
-        CType(txtThrMaxScale, TextBox).Text = ""        ' サーモメモリ 最大値 
-        CType(txtThrMinScale, TextBox).Text = ""        ' サーモメモリ 最小値 
-        CType(txtDenMaxScale, TextBox).Text = ""        ' 濃度メモリ 最大値 
-        CType(txtDenMinScale, TextBox).Text = ""        ' 濃度メモリ 最小値 
+        txtThrMaxScale.Text = ""        ' サーモメモリ 最大値 
+        txtThrMinScale.Text = ""        ' サーモメモリ 最小値 
+        txtDenMaxScale.Text = ""        ' 濃度メモリ 最大値 
+        txtDenMinScale.Text = ""        ' 濃度メモリ 最小値 
 
         ' グラフの線選択
-        chkThr1Visible.Checked = IIf(comModule.gblnInitStatus(0), True, False) ' サーモグラフ１
-        chkThr2Visible.Checked = IIf(comModule.gblnInitStatus(1), True, False) ' サーモグラフ２
-        chkThr3Visible.Checked = IIf(comModule.gblnInitStatus(2), True, False) ' サーモグラフ３
-        chkThr4Visible.Checked = IIf(comModule.gblnInitStatus(3), True, False) ' サーモグラフ４
-        chkThr5Visible.Checked = IIf(comModule.gblnInitStatus(4), True, False) ' サーモグラフ５
-        chkThr6Visible.Checked = IIf(comModule.gblnInitStatus(5), True, False) ' サーモグラフ６
-        chkDen1Visible.Checked = IIf(comModule.gblnInitStatus(6), True, False) ' 濃度グラフ１
-        chkDen2Visible.Checked = IIf(comModule.gblnInitStatus(7), True, False) ' 濃度グラフ２
+        chkThr1Visible.Checked = comModule.gblnInitStatus(0) ' サーモグラフ１
+        chkThr2Visible.Checked = comModule.gblnInitStatus(1) ' サーモグラフ２
+        chkThr3Visible.Checked = comModule.gblnInitStatus(2) ' サーモグラフ３
+        chkThr4Visible.Checked = comModule.gblnInitStatus(3) ' サーモグラフ４
+        chkThr5Visible.Checked = comModule.gblnInitStatus(4) ' サーモグラフ５
+        chkThr6Visible.Checked = comModule.gblnInitStatus(5) ' サーモグラフ６
+        chkDen1Visible.Checked = comModule.gblnInitStatus(6) ' 濃度グラフ１
+        chkDen2Visible.Checked = comModule.gblnInitStatus(7) ' 濃度グラフ２
 
         ' リビジョン
-        If comModule.gFeedBackModel = 0 Then
+        If comModule.gFeedBackModel = GARVETIA.clsCom.ThermoModel.E5CN Then
             numRevision.DecimalPlaces = 1
             numRevision.Increment = 0.1D
         Else
@@ -460,22 +460,22 @@ Partial Public Class frmGraph
     Private Sub SetGrpBox(ByVal flg As Integer, Optional ByVal sts As Boolean = False)
         If flg = 0 Then
             ' Default Status
-            grpThr1.Enabled = IIf(comModule.gblnInitStatus(0), True, False)        ' Thermostat 1
-            grpThr2.Enabled = IIf(comModule.gblnInitStatus(1), True, False)        ' Thermostat 2
-            grpThr3.Enabled = IIf(comModule.gblnInitStatus(2), True, False)        ' Thermostat 3
-            grpThr4.Enabled = IIf(comModule.gblnInitStatus(3), True, False)        ' Thermostat 4
-            grpThr5.Enabled = IIf(comModule.gblnInitStatus(4), True, False)        ' Thermostat 5
-            grpThr6.Enabled = IIf(comModule.gblnInitStatus(5), True, False)        ' Thermostat 6
-            grpDen1.Enabled = IIf(comModule.gblnInitStatus(6), True, False)        ' Densimeter 1 
-            grpDen2.Enabled = IIf(comModule.gblnInitStatus(7), True, False)        ' Densimeter 2
-            grp1.Enabled = IIf(comModule.gblnInitStatus(0), True, False)        ' Thermostat 1
-            grp2.Enabled = IIf(comModule.gblnInitStatus(1), True, False)        ' Thermostat 2
-            grp3.Enabled = IIf(comModule.gblnInitStatus(2), True, False)        ' Thermostat 3
-            grp4.Enabled = IIf(comModule.gblnInitStatus(3), True, False)        ' Thermostat 4
-            grp5.Enabled = IIf(comModule.gblnInitStatus(4), True, False)        ' Thermostat 5
-            grp6.Enabled = IIf(comModule.gblnInitStatus(5), True, False)        ' Thermostat 6
-            grp7.Enabled = IIf(comModule.gblnInitStatus(6), True, False)        ' Densimeter 1 
-            grp8.Enabled = IIf(comModule.gblnInitStatus(7), True, False)        ' Densimeter 2
+            grpThr1.Enabled = comModule.gblnInitStatus(0)        ' Thermostat 1
+            grpThr2.Enabled = comModule.gblnInitStatus(1)        ' Thermostat 2
+            grpThr3.Enabled = comModule.gblnInitStatus(2)        ' Thermostat 3
+            grpThr4.Enabled = comModule.gblnInitStatus(3)        ' Thermostat 4
+            grpThr5.Enabled = comModule.gblnInitStatus(4)        ' Thermostat 5
+            grpThr6.Enabled = comModule.gblnInitStatus(5)        ' Thermostat 6
+            grpDen1.Enabled = comModule.gblnInitStatus(6)        ' Densimeter 1 
+            grpDen2.Enabled = comModule.gblnInitStatus(7)        ' Densimeter 2
+            grp1.Enabled = comModule.gblnInitStatus(0)        ' Thermostat 1
+            grp2.Enabled = comModule.gblnInitStatus(1)        ' Thermostat 2
+            grp3.Enabled = comModule.gblnInitStatus(2)        ' Thermostat 3
+            grp4.Enabled = comModule.gblnInitStatus(3)        ' Thermostat 4
+            grp5.Enabled = comModule.gblnInitStatus(4)        ' Thermostat 5
+            grp6.Enabled = comModule.gblnInitStatus(5)        ' Thermostat 6
+            grp7.Enabled = comModule.gblnInitStatus(6)        ' Densimeter 1 
+            grp8.Enabled = comModule.gblnInitStatus(7)        ' Densimeter 2
         Else
             ' THR
             If gblnInitStatus(0) And gblnUnitStatus(0) = False Then

@@ -755,7 +755,6 @@ Partial Public Class frmGraph
         ' Monitoring restarts only when CheckSwitch returns True; otherwise nothing changes.
         If (CheckSwitch() = True) Then
             '　ファイル場所をチェック
-            strFilePosi = Application.StartupPath & "\Work\BridazaTemp.csv"
             Dim strPath As String
             strPath = Application.StartupPath & "\Work"
             ' CreateDirectory does nothing when the folder already exists, so this is repeatable.

@@ -30,7 +30,7 @@ Public Class frmLarge
     Dim mstrKeepMax As String
     Dim mstrKeepMin As String
 
-    Public Sub New(ByVal unitype As GARVETIA.clsCom.UnitType)
+    Public Sub New(ByVal unitType As GARVETIA.clsCom.UnitType)
         Call Me.InitializeComponent()
 
         chtArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea
@@ -40,7 +40,7 @@ Public Class frmLarge
 
         ' This is stored before SetChart because SetChart builds the axes and series for this unit
         ' type. Setting UnitType later only stores the value and does not rebuild the chart.
-        mUnitType = unitype
+        mUnitType = unitType
 
         mstrKeepMax = ""
         mstrKeepMin = ""
@@ -107,7 +107,7 @@ Public Class frmLarge
         ' チャートの基本設定
         Call InitChart(chtLarge, "chtLarge")
 
-        If (mUnitType = GARVETIA.clsCom.UnitType.Thermostat) Then
+        If (mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT) Then
             ' チャートエリアの追加
             Call AddChartArea(chtLarge, chtArea, "chtArea", 100, False, False, False)
             ' サブスクリーンの追加
@@ -140,7 +140,7 @@ Public Class frmLarge
 
             ' The thermostat is scaled on AxisY and the density meter on AxisY2. This split must
             ' match the True and False flags passed to ScaleChange and ScaleReset.
-            If (mUnitType = GARVETIA.clsCom.UnitType.Thermostat) Then
+            If (mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT) Then
                 ' 恒温槽
                 If (Double.IsNaN(chtLarge.ChartAreas("chtArea").AxisY.Maximum)) Then
                     ' 最大値表示オートスケール設定時
@@ -218,7 +218,7 @@ Public Class frmLarge
         lblTitlePv.Text = gLblPresentValue
 
         lblValuePv.BackColor = Color.Black
-        If (mUnitType = GARVETIA.clsCom.UnitType.Thermostat) Then
+        If (mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT) Then
             lblValuePv.ForeColor = Color.Red
         Else
             lblValuePv.ForeColor = Color.GreenYellow
@@ -226,21 +226,21 @@ Public Class frmLarge
         lblValuePv.Text = ""
 
         ' The present and set values share one unit, chosen by the unit type.
-        lblUnitPv.Text = IIf(mUnitType = GARVETIA.clsCom.UnitType.Thermostat, gLblUnitThermoStat, gLblUnitDensiMeter)
+        lblUnitPv.Text = IIf(mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT, gLblUnitThermoStat, gLblUnitDensiMeter)
 
         lblTitleSv.Text = gLblSettingValue
 
         lblValueSv.BackColor = Color.Black
-        If (mUnitType = GARVETIA.clsCom.UnitType.Thermostat) Then
+        If (mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT) Then
             lblValueSv.ForeColor = Color.GreenYellow
         Else
             lblValueSv.ForeColor = Color.Orange
         End If
         lblValueSv.Text = ""
 
-        lblUnitSv.Text = IIf(mUnitType = GARVETIA.clsCom.UnitType.Thermostat, gLblUnitThermoStat, gLblUnitDensiMeter)
+        lblUnitSv.Text = IIf(mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT, gLblUnitThermoStat, gLblUnitDensiMeter)
 
-        grpType.Text = IIf(mUnitType = GARVETIA.clsCom.UnitType.Thermostat, gGrpThermoStat, gGrpDensiMeter)
+        grpType.Text = IIf(mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT, gGrpThermoStat, gGrpDensiMeter)
 
         ' DataX, DataPv and DataSv must be assigned before SetCaption runs. The series names must
         ' match those given in SetChart.
@@ -251,7 +251,7 @@ Public Class frmLarge
 
         ' The kept bounds are read before the auto radio is checked, because its CheckedChanged
         ' handler passes them to ScaleReset.
-        If (mUnitType = GARVETIA.clsCom.UnitType.Thermostat) Then
+        If (mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT) Then
             ' 恒温槽
             mstrKeepMax = IIf(Double.IsNaN(chtLarge.ChartAreas("chtArea").AxisY.Maximum), "", chtLarge.ChartAreas("chtArea").AxisY.Maximum)
             mstrKeepMin = IIf(Double.IsNaN(chtLarge.ChartAreas("chtArea").AxisY.Minimum), "", chtLarge.ChartAreas("chtArea").AxisY.Minimum)
@@ -314,7 +314,7 @@ Public Class frmLarge
 
         Me.Refresh()
 
-        If (mUnitType = GARVETIA.clsCom.UnitType.Thermostat) Then
+        If (mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT) Then
             ' 恒温槽
             If (Double.IsNaN(chtLarge.ChartAreas("chtArea").AxisY.Maximum)) Then
                 mstrKeepMax = ""
@@ -373,7 +373,7 @@ Public Class frmLarge
     '　　　　　：返値：なし
     '*****************************************************
     Private Sub btnThrScale_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScale.Click
-        If (mUnitType = GARVETIA.clsCom.UnitType.Thermostat) Then
+        If (mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT) Then
             Call ScaleChange(chtLarge, txtMinScale, mstrKeepMin, txtMaxScale, mstrKeepMax, False)
         Else
             ' The density meter passes True, which matches the AxisY2 bounds kept for it.
@@ -388,7 +388,7 @@ Public Class frmLarge
     '************************************************************
     Private Sub rdoAutoScale_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoAutoScale.CheckedChanged
         If (rdoAutoScale.Checked) Then
-            If (mUnitType = GARVETIA.clsCom.UnitType.Thermostat) Then
+            If (mUnitType = GARVETIA.clsCom.UnitType.THERMOSTAT) Then
                 ' スケール再設定
                 Call ScaleReset(chtLarge, txtMinScale, mstrKeepMin, txtMaxScale, mstrKeepMax, False)
             Else

@@ -327,11 +327,9 @@ Public Class frmSetCon
     ''' <remarks></remarks>
     Private Function CheckUnit(UnitType As UnitType, _
                                UnitNo As Integer) As Boolean
-        Dim dStartDegree As Double
         Dim dSetDegree As Double
         Dim blnReturn As Boolean
 
-        dStartDegree = 0
         dSetDegree = 0
         blnReturn = False
 
@@ -407,34 +405,34 @@ Public Class frmSetCon
     ''' <remarks></remarks>
     Private Sub SetVisible()
         'サーモスタット、密度計表示
-        lblThr1.Visible = CBool(IIf(gblnInitStatus(0) = True, True, False))
-        lblThr2.Visible = CBool(IIf(gblnInitStatus(1) = True, True, False))
-        lblThr3.Visible = CBool(IIf(gblnInitStatus(2) = True, True, False))
-        lblThr4.Visible = CBool(IIf(gblnInitStatus(3) = True, True, False))
-        lblThr5.Visible = CBool(IIf(gblnInitStatus(4) = True, True, False))
-        lblThr6.Visible = CBool(IIf(gblnInitStatus(5) = True, True, False))
-        lblDen1.Visible = CBool(IIf(gblnInitStatus(6) = True, True, False))
-        lblDen2.Visible = CBool(IIf(gblnInitStatus(7) = True, True, False))
+        lblThr1.Visible = gblnInitStatus(0)
+        lblThr2.Visible = gblnInitStatus(1)
+        lblThr3.Visible = gblnInitStatus(2)
+        lblThr4.Visible = gblnInitStatus(3)
+        lblThr5.Visible = gblnInitStatus(4)
+        lblThr6.Visible = gblnInitStatus(5)
+        lblDen1.Visible = gblnInitStatus(6)
+        lblDen2.Visible = gblnInitStatus(7)
 
         '切り替えスイッチ
         'サーモ
-        rdoThrOff1.Visible = CBool(IIf(gblnInitStatus(0) = True, True, False))
-        rdoThrOn1.Visible = CBool(IIf(gblnInitStatus(0) = True, True, False))
-        rdoThrOff2.Visible = CBool(IIf(gblnInitStatus(1) = True, True, False))
-        rdoThrOn2.Visible = CBool(IIf(gblnInitStatus(1) = True, True, False))
-        rdoThrOff3.Visible = CBool(IIf(gblnInitStatus(2) = True, True, False))
-        rdoThrOn3.Visible = CBool(IIf(gblnInitStatus(2) = True, True, False))
-        rdoThrOff4.Visible = CBool(IIf(gblnInitStatus(3) = True, True, False))
-        rdoThrOn4.Visible = CBool(IIf(gblnInitStatus(3) = True, True, False))
-        rdoThrOff5.Visible = CBool(IIf(gblnInitStatus(4) = True, True, False))
-        rdoThrOn5.Visible = CBool(IIf(gblnInitStatus(4) = True, True, False))
-        rdoThrOff6.Visible = CBool(IIf(gblnInitStatus(5) = True, True, False))
-        rdoThrOn6.Visible = CBool(IIf(gblnInitStatus(5) = True, True, False))
+        rdoThrOff1.Visible = gblnInitStatus(0)
+        rdoThrOn1.Visible = gblnInitStatus(0)
+        rdoThrOff2.Visible = gblnInitStatus(1)
+        rdoThrOn2.Visible = gblnInitStatus(1)
+        rdoThrOff3.Visible = gblnInitStatus(2)
+        rdoThrOn3.Visible = gblnInitStatus(2)
+        rdoThrOff4.Visible = gblnInitStatus(3)
+        rdoThrOn4.Visible = gblnInitStatus(3)
+        rdoThrOff5.Visible = gblnInitStatus(4)
+        rdoThrOn5.Visible = gblnInitStatus(4)
+        rdoThrOff6.Visible = gblnInitStatus(5)
+        rdoThrOn6.Visible = gblnInitStatus(5)
         '密度
-        rdoDenOff1.Visible = CBool(IIf(gblnInitStatus(6) = True, True, False))
-        rdoDenOn1.Visible = CBool(IIf(gblnInitStatus(6) = True, True, False))
-        rdoDenOff2.Visible = CBool(IIf(gblnInitStatus(7) = True, True, False))
-        rdoDenOn2.Visible = CBool(IIf(gblnInitStatus(7) = True, True, False))
+        rdoDenOff1.Visible = gblnInitStatus(6)
+        rdoDenOn1.Visible = gblnInitStatus(6)
+        rdoDenOff2.Visible = gblnInitStatus(7)
+        rdoDenOn2.Visible = gblnInitStatus(7)
 
     End Sub
     ''' <summary>

@@ -81,14 +81,14 @@ Partial Public Class frmSetIniEx
         grpDen1.Text = gDensiMeter1
         grpDen2.Text = gDensiMeter2
         ' These lines read gblnInitStatus, so SetUnitStatus must run before this.
-        grpThr1.Enabled = IIf(gblnInitStatus(0) = False, False, True)
-        grpThr2.Enabled = IIf(gblnInitStatus(1) = False, False, True)
-        grpThr3.Enabled = IIf(gblnInitStatus(2) = False, False, True)
-        grpThr4.Enabled = IIf(gblnInitStatus(3) = False, False, True)
-        grpThr5.Enabled = IIf(gblnInitStatus(4) = False, False, True)
-        grpThr6.Enabled = IIf(gblnInitStatus(5) = False, False, True)
-        grpDen1.Enabled = IIf(gblnInitStatus(6) = False, False, True)
-        grpDen2.Enabled = IIf(gblnInitStatus(7) = False, False, True)
+        grpThr1.Enabled = gblnInitStatus(0)
+        grpThr2.Enabled = gblnInitStatus(1)
+        grpThr3.Enabled = gblnInitStatus(2)
+        grpThr4.Enabled = gblnInitStatus(3)
+        grpThr5.Enabled = gblnInitStatus(4)
+        grpThr6.Enabled = gblnInitStatus(5)
+        grpDen1.Enabled = gblnInitStatus(6)
+        grpDen2.Enabled = gblnInitStatus(7)
 
         lblChartBackColor.Text = gLblChartBackColor
         lblChartAreaBackTopColor.Text = gLblChartAreaBackTopColor
