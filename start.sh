@@ -6,7 +6,7 @@ cd "$(dirname "$0")"
 root=$PWD
 stubs/units.sh start "$@" || exit 1
 trap '"$root/stubs/units.sh" stop' EXIT
-cd 002_Bridaza/src/bin/Debug/net48
+cd Bridaza/src/bin/Debug/net48
 export MONO_IOMAP=all LD_PRELOAD=$root/stubs/serial/libptyioctl.so
 if [ -n "$DISPLAY" ]; then
     mono Bridaza.exe

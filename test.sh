@@ -5,6 +5,6 @@ set -e
 cd "$(dirname "$0")"
 ./build.sh
 export MONO_IOMAP=all LD_PRELOAD=$PWD/stubs/serial/libptyioctl.so
-runner=002_Bridaza/tests/bin/Debug/net48/xunit.console.exe
+runner=Bridaza/tests/bin/Debug/net48/xunit.console.exe
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" \
-    001_GARVETIA/tests/bin/Debug/net48/GARVETIA.Tests.dll 002_Bridaza/tests/bin/Debug/net48/Bridaza.Tests.dll -noshadow
+    GARVETIA/tests/bin/Debug/net48/GARVETIA.Tests.dll Bridaza/tests/bin/Debug/net48/Bridaza.Tests.dll -noshadow
